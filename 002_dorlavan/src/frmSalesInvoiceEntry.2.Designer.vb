@@ -1,0 +1,77 @@
+Option Compare Text
+
+Partial Class frmSalesInvoiceEntry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkLabel10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtfather As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txthsn As System.Windows.Forms.TextBox
+    Friend WithEvents txtunit As System.Windows.Forms.TextBox
+    Friend WithEvents txtagent As System.Windows.Forms.TextBox
+    Friend WithEvents lstagent As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents txtagid As System.Windows.Forms.TextBox
+    Friend WithEvents lblagent As System.Windows.Forms.Label
+    Friend WithEvents txtagedays As System.Windows.Forms.TextBox
+    Friend WithEvents txtupid As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents dgvt As System.Windows.Forms.DataGridView
+    Friend WithEvents txttmode As System.Windows.Forms.ComboBox
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents txttdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txttamount As System.Windows.Forms.TextBox
+    Friend WithEvents txttremark As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents txttid As System.Windows.Forms.TextBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Delete As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents prt As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents slt As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents productid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents did As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProductName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents [type] As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents price As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents reporting As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents unit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tedit As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents DataGridViewButtonColumn3 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents tid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tdate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tamount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tmode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tremark As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tuserid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cbnewpage As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents dgv4 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents txtdisper As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel12 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents productid1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents did1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents productname1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents description1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents price1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents reporting1 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,146 @@
+Option Compare Text
+
+Imports System.Data.SqlClient
+Imports System.Data.SQLite
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.CrystalReports.Engine
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmSalesInvoiceEntry
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' InitializeComponent builds every control declared below. Any constructor code that touches a
+    ''' control must come after this call, or it will find the field still Nothing.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The Finally makes the base Dispose run even if disposing the component container throws,
+        ' so the form's window handle is always released.
+        Try
+            ' disposing is False only when this is called from a finalizer. Other managed objects
+            ' must not be touched then. components stays Nothing unless the designer placed a
+            ' component that needs the container.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' All controls are declared Friend WithEvents so that Handles clauses in the other part of
+    ''' this partial class can attach to them. Assigning a new object to one of these fields moves
+    ''' those handlers to the new object.
+    ''' </summary>
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnsave As System.Windows.Forms.Button
+    Friend WithEvents btnclose As System.Windows.Forms.Button
+    Friend WithEvents txtinvno As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtname As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtaddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtmobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cmbmode As System.Windows.Forms.ComboBox
+    Friend WithEvents chktotaldiscount As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtdiscountper As System.Windows.Forms.TextBox
+    Friend WithEvents txtpaidamount_main As System.Windows.Forms.TextBox
+    Friend WithEvents lblpaymenttype As System.Windows.Forms.Label
+    Friend WithEvents txtsubtotal As System.Windows.Forms.TextBox
+    Friend WithEvents txtdiscountamount As System.Windows.Forms.TextBox
+    Friend WithEvents txtothercharges As System.Windows.Forms.TextBox
+    Friend WithEvents txtgtotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtproductid As System.Windows.Forms.TextBox
+    Friend WithEvents txtproduct As System.Windows.Forms.TextBox
+    Friend WithEvents txtdesc As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    ''' <summary>
+    ''' Although named with a txt prefix, this and txtddate are DateTimePicker controls. Read their
+    ''' Value, not a parsed Text.
+    ''' </summary>
+    Friend WithEvents txtdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtddate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtclientid As System.Windows.Forms.TextBox
+    Friend WithEvents txtid As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents lststudent As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents txtdue As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' This is also a DateTimePicker, like txtreportingdate and txttdate further down.
+    ''' </summary>
+    Friend WithEvents txtupdatedon As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnnew As System.Windows.Forms.Button
+    Friend WithEvents lstproduct As System.Windows.Forms.ListView
+    Friend WithEvents id As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Name1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Mobile As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents unit1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnreprint As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel13 As System.Windows.Forms.LinkLabel
+    ''' <summary>
+    ''' This is a RichTextBox. Its Text holds plain text, and any formatting is kept only in its Rtf
+    ''' property.
+    ''' </summary>
+    Friend WithEvents txtcomment As System.Windows.Forms.RichTextBox
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' This is a check box column, so its cell Value is Boolean or Nothing for a row that has never
+    ''' been checked.
+    ''' </summary>
+    Friend WithEvents Bold As System.Windows.Forms.DataGridViewCheckBoxColumn
+    ''' <summary>
+    ''' Detete is the name the designer uses for this button column. Code that refers to the column
+    ''' must use that exact name.
+    ''' </summary>
+    Friend WithEvents Detete As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents val1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents val2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents val3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents val4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents val5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents min As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents max As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents testcode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents method As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    ''' <summary>
+    ''' Both adapters are form-level fields, so every method in this form that uses them shares the
+    ''' same instance. VB runs field initializers before the constructor body, so both adapters
+    ''' already exist when InitializeComponent runs.
+    ''' </summary>
+    Dim daH As New SQLiteDataAdapter
+    Dim da As New SQLiteDataAdapter
+
+End Class
