@@ -1,0 +1,3 @@
+Public Class dbrepair
+    Inherits System.Windows.Forms.Form
+End Class
