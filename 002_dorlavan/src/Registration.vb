@@ -36,8 +36,18 @@ Public Class Registration
         Dim query As String
         currentdate = a.Month.ToString() + "/" + a.Day.ToString() + "/" + a.Year.ToString()
 
+        query = "insert into tblfirm (User_Name, User_Address, User_GSTIN, User_Cname, User_Mobile, user_email, user_emailpswd, user_key) values (@User_Name, @User_Address, @User_GSTIN, @User_Cname, @User_Mobile, @user_email, @user_emailpswd, @user_key)"
+
         Try
             da.InsertCommand = New SQLiteCommand(query, con)
+            da.InsertCommand.Parameters.AddWithValue("@User_Name", txtname.Text)
+            da.InsertCommand.Parameters.AddWithValue("@User_Address", txtadds.Text)
+            da.InsertCommand.Parameters.AddWithValue("@User_GSTIN", txtgst.Text)
+            da.InsertCommand.Parameters.AddWithValue("@User_Cname", txtcontact.Text)
+            da.InsertCommand.Parameters.AddWithValue("@User_Mobile", txtno.Text)
+            da.InsertCommand.Parameters.AddWithValue("@user_email", txtgmail.Text)
+            da.InsertCommand.Parameters.AddWithValue("@user_emailpswd", txtgmailpassword.Text)
+            da.InsertCommand.Parameters.AddWithValue("@user_key", txtregkey.Text)
             da.InsertCommand.ExecuteNonQuery()
             My.Settings.ackey = txtfooter.Text
             My.Settings.Save()

@@ -1,0 +1,3 @@
+Public Class docmaster
+
+End Class

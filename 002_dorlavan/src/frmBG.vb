@@ -1,0 +1,17 @@
+Public Class frmBG
+
+    ''Dashboard behind the child forms; Login fills its labels and enables the buttons of the user's rights
+    Private Sub frmBG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.MdiParent = MDIParent1
+    End Sub
+
+    ''F1 to F4 and f7 to f10 open the billing, bill list, test master, doctor and patient forms
+
+    Private Sub f5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f5.Click
+        Dbsetup.Show()
+    End Sub
+
+    Private Sub f6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f6.Click
+        GlobalValues.PP_Autobackup()
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class frmHelpContact
+
+End Class
