@@ -592,7 +592,8 @@ Module GlobalValues
         Try
             If My.Settings.server = "" Then svr = appPath & "\labdb.db" Else svr = My.Settings.server
 
-            My.Computer.FileSystem.CopyFile(svr, My.Settings.backuppath & "\patho_" & dd.ToString("dd-MM-yy HH.mm.ss") & ".db", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
+            ' The same copy as My.Computer.FileSystem.CopyFile, whose form with dialogs copies a folder under Mono.
+            FileIO.FileSystem.CopyFile(svr, My.Settings.backuppath & "\patho_" & dd.ToString("dd-MM-yy HH.mm.ss") & ".db", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.DoNothing)
         Catch ex As Exception
             MsgBox("Error..," & Environment.NewLine & "" + Err.Description + "", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
 

@@ -6,6 +6,7 @@ Public Class MDIParent1
         Dim disk As New System.Management.ManagementObject(String.Format("win32_logicaldisk.deviceid=""{0}:""", "C"))
         disk.Get()
         Me.Text = disk("VolumeSerialNumber").ToString()
+        ' Given before it shows: a form that takes its MDI parent in its own Load is loaded twice under Mono.
         Login.MdiParent = Me
         Login.Show()
     End Sub

@@ -19,7 +19,9 @@ Public Class RijndaelSimple
         End Using
     End Function
 
+    ' A blank text (no code stored yet) gives Nothing, as Registration's pp_filldetails expects.
     Public Shared Function Decrypt(cipherText As String) As String
+        If cipherText = "" Then Return Nothing
         Using cipher As Rijndael = CreateCipher(),
               crypto As New CryptoStream(New MemoryStream(Convert.FromBase64String(cipherText)), cipher.CreateDecryptor(), CryptoStreamMode.Read),
               reader As New StreamReader(crypto, Encoding.UTF8)

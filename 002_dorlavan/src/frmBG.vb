@@ -3,6 +3,9 @@ Public Class frmBG
     ''Dashboard behind the child forms; Login fills its labels and enables the buttons of the user's rights
     Private Sub frmBG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIParent1
+        ' Filling the window rather than maximized: under Mono a maximized child hangs the children
+        ' opened after it that take their MDI parent in their own Load.
+        Me.Dock = DockStyle.Fill
     End Sub
 
     ''F1 to F4 and f7 to f10 open the billing, bill list, test master, doctor and patient forms
