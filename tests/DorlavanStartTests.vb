@@ -95,8 +95,8 @@ Public Class DorlavanStartTests
     <Fact>
     Public Sub DbSettings_SavesTheChosenDatabaseAndConnectsToIt()
         Dim other = Path.Combine(Lab.Folder, "other.db")
-        File.Copy(Lab.Db, other, True)
         Using lab As New Lab
+            File.Copy(Lab.Db, other, True)
             lab.Boxes.FileName = other
             UtilityTests.Click(Program.Forms.Login.LinkLabel1)
             Dim f = Program.Forms.Dbsetup

@@ -13,7 +13,7 @@ Public Class PdfUploadTests
     Private ReadOnly settings As pdfupload.My.MySettings = pdfupload.My.MySettings.Default
     Private ReadOnly kept As Object() = {settings.ackey, settings.instance, settings.server, settings.Explicit, settings.qrconfig}
     Private ReadOnly qrconfig As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "qrconfig.txt")
-    Private ReadOnly export As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "pdfupload-export")).FullName
+    Private ReadOnly export As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "pdfupload-export-" & Process.GetCurrentProcess().Id)).FullName
     Private ReadOnly remote As String = Path.Combine(Environment.GetEnvironmentVariable("FTPROOT"), Serial())
 
     ' No key, and the settings' default for QR config (read qrconfig.txt, empty as shipped).

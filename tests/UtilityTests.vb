@@ -3,6 +3,9 @@ Imports Microsoft.Win32
 Imports Xunit
 
 Public Class UtilityTests
+    Implements IDisposable
+
+    Private form As utility.Form1
     Private ReadOnly appPath As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
     Private ReadOnly img As String = Path.Combine(appPath, "img")
 
@@ -10,15 +13,15 @@ Public Class UtilityTests
         Return File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", program & ".log")).Last
     End Function
 
-    Private Shared Function Start() As utility.Form1
-        Dim f = utility.My.MyProject.Forms.Form1
-        f.Show()
-        Return f
+    Private Function Start() As utility.Form1
+        form = utility.My.MyProject.Forms.Form1
+        form.Show()
+        Return form
     End Function
 
     ' A 10 x 12 picture as the user would choose it.
     Private Shared Function ChosenPicture() As String
-        Dim chosen = Path.Combine(Path.GetTempPath(), "chosen.jpg")
+        Dim chosen = Path.ChangeExtension(Path.GetTempFileName(), ".jpg")
         Using picture As New Bitmap(10, 12)
             picture.Save(chosen, Imaging.ImageFormat.Jpeg)
         End Using
@@ -48,7 +51,6 @@ Public Class UtilityTests
             Assert.Equal("/s India Standard Time", LastCall("tzutil"))
             ' File ACLs are Windows': under Mono the grant fails with the code's own message.
             Assert.Equal({"File Setting Error."}, boxes.Seen)
-            f.Close()
         End Using
     End Sub
 
@@ -56,7 +58,7 @@ Public Class UtilityTests
     Public Sub Start_WithAPictureMissing_StopsTheLoad()
         Dim errors As New List(Of Exception)
         Dim handler As Threading.ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception)
-        File.Move(Path.Combine(img, "left.jpg"), Path.Combine(img, "left.tmp"))
+        File.Delete(Path.Combine(img, "left.jpg"))
         AddHandler Application.ThreadException, handler
         Try
             Using boxes As New MessageBoxes
@@ -64,11 +66,10 @@ Public Class UtilityTests
                 Assert.IsAssignableFrom(Of IOException)(errors.Single)
                 Assert.Null(f.pbleft.Image)
                 Assert.Equal("", f.txtdatapath.Text)
-                f.Close()
             End Using
         Finally
             RemoveHandler Application.ThreadException, handler
-            File.Move(Path.Combine(img, "left.tmp"), Path.Combine(img, "left.jpg"))
+            File.Copy(Path.Combine(img, "blank.jpg"), Path.Combine(img, "left.jpg"))
         End Try
     End Sub
 
@@ -80,7 +81,6 @@ Public Class UtilityTests
             f.Button3.PerformClick()
             Assert.Equal({"Date format set successfully.", "Time Zone set successfully."}, boxes.Seen)
             Assert.Equal("/s India Standard Time", LastCall("tzutil"))
-            f.Close()
         End Using
     End Sub
 
@@ -91,7 +91,6 @@ Public Class UtilityTests
             boxes.Seen.Clear()
             f.Button1.PerformClick()
             Assert.Equal({"Err"}, boxes.Seen)
-            f.Close()
         End Using
     End Sub
 
@@ -104,7 +103,6 @@ Public Class UtilityTests
             f.Button4.PerformClick()
             Assert.Equal("/i D:\setup\CRRuntime_32bit_13_0_20.msi /qb", LastCall("msiexec"))
             Assert.Equal({"Crystal Report Viewer Installation Complete."}, boxes.Seen)
-            f.Close()
         End Using
     End Sub
 
@@ -119,7 +117,6 @@ Public Class UtilityTests
             f.FolderBrowserDialog1.SelectedPath = appPath
             f.Button5.PerformClick()
             Assert.Equal(img, f.txtdatapath.Text)
-            f.Close()
         End Using
     End Sub
 
@@ -139,7 +136,6 @@ Public Class UtilityTests
             File.Copy(Path.Combine(img, "blank_h.jpg"), Path.Combine(img, "header.jpg"), True)
             f.Button9.PerformClick()
             Assert.Equal(New Size(10, 12), f.pbheader.Image.Size)
-            f.Close()
         End Using
     End Sub
 
@@ -162,7 +158,6 @@ Public Class UtilityTests
                 Assert.Equal(Image.FromFile(Path.Combine(img, link.Item4)).Size, link.Item2.Image.Size)
             Next
             Assert.Equal(Enumerable.Repeat("Do You Want To Remove?", 8), boxes.Seen)
-            f.Close()
         End Using
     End Sub
 
@@ -170,5 +165,9 @@ Public Class UtilityTests
     Public Shared Sub Click(link As LinkLabel)
         Dim raise = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         raise.Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If form IsNot Nothing Then form.Close()
     End Sub
 End Class
