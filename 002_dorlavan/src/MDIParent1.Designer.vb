@@ -24,6 +24,8 @@ Partial Class MDIParent1
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.MasterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TestMasterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TestEntryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BillingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReportsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DocrefToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -53,10 +55,23 @@ Partial Class MDIParent1
         '
         'MasterToolStripMenuItem
         '
+        Me.MasterToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TestMasterToolStripMenuItem, Me.TestEntryToolStripMenuItem})
         Me.MasterToolStripMenuItem.ForeColor = System.Drawing.Color.White
         Me.MasterToolStripMenuItem.Name = "MasterToolStripMenuItem"
         Me.MasterToolStripMenuItem.Size = New System.Drawing.Size(64, 22)
         Me.MasterToolStripMenuItem.Text = "Master"
+        '
+        'TestMasterToolStripMenuItem
+        '
+        Me.TestMasterToolStripMenuItem.Name = "TestMasterToolStripMenuItem"
+        Me.TestMasterToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.TestMasterToolStripMenuItem.Text = "Test Master"
+        '
+        'TestEntryToolStripMenuItem
+        '
+        Me.TestEntryToolStripMenuItem.Name = "TestEntryToolStripMenuItem"
+        Me.TestEntryToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.TestEntryToolStripMenuItem.Text = "Test Entry"
         '
         'BillingToolStripMenuItem
         '
@@ -175,6 +190,8 @@ Partial Class MDIParent1
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents MasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BillingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DocrefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

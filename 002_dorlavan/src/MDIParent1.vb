@@ -13,6 +13,15 @@ Public Class MDIParent1
 
     ''Master, Billing, Reports and Docref open the test master, billing and bill list forms
 
+    Private Sub TestMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestMasterToolStripMenuItem.Click
+        frmProductMaster.Show()
+    End Sub
+
+    Private Sub TestEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestEntryToolStripMenuItem.Click
+        frmProductEntry.MdiParent = Me
+        frmProductEntry.Show()
+    End Sub
+
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         User_Entry.Show()
     End Sub

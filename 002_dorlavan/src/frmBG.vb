@@ -10,6 +10,16 @@ Public Class frmBG
 
     ''F1 to F4 and f7 to f10 open the billing, bill list, test master, doctor and patient forms
 
+    Private Sub f7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f7.Click
+        frmProductMaster.Show()
+    End Sub
+
+    Private Sub f8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f8.Click
+        ' Given before it shows: a form that takes its MDI parent in its own Load is loaded twice under Mono.
+        frmProductEntry.MdiParent = MDIParent1
+        frmProductEntry.Show()
+    End Sub
+
     Private Sub f5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f5.Click
         Dbsetup.Show()
     End Sub

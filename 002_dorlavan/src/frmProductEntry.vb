@@ -14,14 +14,16 @@ Public Class frmProductEntry
     Private Sub frmProductEntry_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.MdiParent = MDIParent1
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
+        ' Unseeded, Rnd repeats its sequence in every run, and the random testcodes of btnsave with it.
+        Randomize()
 
         ' Category names are displayed and catid is the value. The save stores
         ' cmbtype.SelectedValue, not the displayed text.
         GlobalValues.PP_FillCombo(cmbtype, "SELECT catname,catid FROM tblcategory", "catname", "catid")
 
-        ''add blank row
+        ''add blank row (one value a column: Mono refuses more values than the grid has cells)
 
-        dgv.Rows.Add("", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+        dgv.Rows.Add("", "", "", "", "", "", "", "", "", "", "", "", "")
 
     End Sub
 
@@ -466,7 +468,12 @@ Public Class frmProductEntry
             .ClearSelection()
             .Rows(SelectedRowIndex + 1).Cells(SelectedColumnIndex).Selected = True
             .FirstDisplayedScrollingRowIndex = (SelectedRowIndex + 1)
-            .CurrentCell = .Item(.FirstDisplayedCell.ColumnIndex, SelectedRowIndex + 1)
+            ' As in LinkLabel2: where the grid gives no FirstDisplayedCell (Mono), the moved row stays
+            ' selected without becoming the current cell.
+            Try
+                .CurrentCell = .Item(.FirstDisplayedCell.ColumnIndex, SelectedRowIndex + 1)
+            Catch
+            End Try
         End With
     End Sub
 
