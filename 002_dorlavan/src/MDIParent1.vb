@@ -22,6 +22,10 @@ Public Class MDIParent1
         frmProductEntry.Show()
     End Sub
 
+    Private Sub BillingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BillingToolStripMenuItem.Click
+        frmSalesInvoiceEntry.Show()
+    End Sub
+
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         User_Entry.Show()
     End Sub

@@ -20,6 +20,18 @@ Public Class frmBG
         frmProductEntry.Show()
     End Sub
 
+    Private Sub F1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F1.Click
+        frmSalesInvoiceEntry.Show()
+    End Sub
+
+    Private Sub f9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f9.Click
+        docmastershort.Show()
+    End Sub
+
+    Private Sub f10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f10.Click
+        PatientEntry.Show()
+    End Sub
+
     Private Sub f5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f5.Click
         Dbsetup.Show()
     End Sub

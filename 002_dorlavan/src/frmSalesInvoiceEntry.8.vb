@@ -327,6 +327,8 @@ Partial Public Class frmSalesInvoiceEntry
         Try
             Dim x As Decimal
             For Each dr As DataGridViewRow In dgv.Rows
+                ' The line being changed counts at its new rate.
+                If dr.Cells("did").Value = txtdid.Text Then dr.Cells("price").Value = txtprice.Text
                 ' Val turns an empty or non-numeric price into 0. For example, prices 150, "" and
                 ' 200 give a subtotal of 350.
                 x = Val(x) + Val(dr.Cells("price").Value)

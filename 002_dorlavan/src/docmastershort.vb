@@ -1,0 +1,31 @@
+Option Compare Text
+Imports System.Data.SQLite
+
+Public Class docmastershort
+
+    Private Sub docmastershort_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.MdiParent = MDIParent1
+    End Sub
+
+    ' Adds the referring doctor to tbldoctor, where the billing form's doctor search finds it.
+    Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
+        If Not GF_Validate_Values(txtname.Text, "NB") Then
+            MsgBox("Please enter doctor name.", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Try
+            Using cmd As New SQLiteCommand("INSERT INTO tbldoctor (docname) VALUES (@docname)", con)
+                cmd.Parameters.AddWithValue("@docname", txtname.Text.Trim)
+                cmd.ExecuteNonQuery()
+            End Using
+            MsgBox("Data Saved Successfully")
+            Me.Close()
+        Catch ex As Exception
+            MsgBox("Data Not Saved..," & ex.Message, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
+        Me.Close()
+    End Sub
+End Class
