@@ -10,6 +10,28 @@ Public Class frmBG
 
     ''F1 to F4 and f7 to f10 open the billing, bill list, test master, doctor and patient forms
 
+    Private Sub f7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f7.Click
+        frmProductMaster.Show()
+    End Sub
+
+    Private Sub f8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f8.Click
+        ' Given before it shows: a form that takes its MDI parent in its own Load is loaded twice under Mono.
+        frmProductEntry.MdiParent = MDIParent1
+        frmProductEntry.Show()
+    End Sub
+
+    Private Sub F1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F1.Click
+        frmSalesInvoiceEntry.Show()
+    End Sub
+
+    Private Sub f9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f9.Click
+        docmastershort.Show()
+    End Sub
+
+    Private Sub f10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f10.Click
+        PatientEntry.Show()
+    End Sub
+
     Private Sub f5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f5.Click
         Dbsetup.Show()
     End Sub
