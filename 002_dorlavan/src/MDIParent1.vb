@@ -26,6 +26,10 @@ Public Class MDIParent1
         frmSalesInvoiceEntry.Show()
     End Sub
 
+    Private Sub ReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem.Click, DocrefToolStripMenuItem.Click
+        frmSalesInvoiceMaster.Show()
+    End Sub
+
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         User_Entry.Show()
     End Sub

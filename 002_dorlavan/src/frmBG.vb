@@ -24,6 +24,10 @@ Public Class frmBG
         frmSalesInvoiceEntry.Show()
     End Sub
 
+    Private Sub F2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F2.Click, F3.Click, F4.Click
+        frmSalesInvoiceMaster.Show()
+    End Sub
+
     Private Sub f9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f9.Click
         docmastershort.Show()
     End Sub

@@ -439,7 +439,7 @@ Public Class frmSalesInvoiceMaster
                         .Items(.Items.Count - 1).SubItems.Add(dt1.Rows(i).Item("age"))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("sex")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("mobile")))
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("Last_Entry")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("Last_Entry").ToString))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("upid")))
                     Next
                 End With
@@ -471,7 +471,7 @@ Public Class frmSalesInvoiceMaster
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("age")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("sex")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("mobile")))
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("Last_Entry")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("Last_Entry").ToString))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("upid")))
                     Next
                 End With
@@ -619,8 +619,9 @@ Public Class frmSalesInvoiceMaster
     End Sub
 
     Private Sub dgv1_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles dgv1.RowPostPaint
-        If e.RowIndex >= 0 Then
-            ' Sno is unbound, so the number is rewritten on every paint from the displayed row
+        ' Setting a cell repaints it, so the number is set only when it differs.
+        If e.RowIndex >= 0 AndAlso dgv1.Rows(e.RowIndex).Cells(2).Value <> e.RowIndex + 1 Then
+            ' Sno is unbound, so the number is rewritten on paint from the displayed row
             ' order, and it restarts at 1 after sorting.
             dgv1.Rows(e.RowIndex).Cells(2).Value = e.RowIndex + 1
         End If
