@@ -10,8 +10,8 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
 
         Friend Table As DataTable
 
-        Public Sub SetDataSource(dataSet As DataTable)
-            Table = dataSet
+        Public Sub SetDataSource(dataTable As DataTable)
+            Table = dataTable
         End Sub
     End Class
 End Namespace
