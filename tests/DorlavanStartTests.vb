@@ -24,7 +24,7 @@ Public Class DorlavanStartTests
     End Sub
 
     <Fact>
-    Public Sub Login_WithoutAKey_IsRefusedAndOpensRegistration()
+    Public Sub Login_WithoutAKey_IsRefusedAndOpensRegistration_WhichClosesAndLoginGoesOn()
         Using lab As New Lab
             Program.Forms.Login.btnlogin.PerformClick()
             Assert.Equal(3, lab.Boxes.Seen.Count)
@@ -34,6 +34,10 @@ Public Class DorlavanStartTests
             Assert.True(Program.Forms.Registration.Visible)
             Assert.False(lab.Main.MenuStrip1.Visible)
             Assert.True(Program.Forms.Login.Visible)
+            Program.Forms.Registration.btnclose.PerformClick()
+            Lab.Pump(500)
+            lab.LogIn("admin", "admin")
+            Assert.True(Program.Forms.frmBG.Visible)
         End Using
     End Sub
 

@@ -3,7 +3,8 @@ Imports System.IO
 
 ' dorlavan for a test: a fresh labdb.db made from labdb.sql in the test output folder (the program's own
 ' folder here), settings at their defaults, message boxes answered, and the main window started as the
-' program starts it (Login comes up). LogIn goes in behind the licence. Dispose closes the main window.
+' program starts it (Login comes up). LogIn goes in behind the licence. Dispose closes the main window
+' and fails the test when an exception reached the message loop (in the real program it ends it).
 Public Class Lab
     Implements IDisposable
 
@@ -11,6 +12,7 @@ Public Class Lab
     Public Shared ReadOnly Db As String = Path.Combine(Folder, "labdb.db")
     Public ReadOnly Boxes As MessageBoxes
     Public Main As dorlavan.MDIParent1
+    Private ReadOnly Errors As New List(Of Exception)
 
     Public Sub New(Optional answer As DialogResult = DialogResult.OK)
         dorlavan.GlobalValues.con.Close()
@@ -24,6 +26,7 @@ Public Class Lab
         Dim server = dorlavan.My.Settings.server
         dorlavan.My.Settings.Reset()
         Boxes = New MessageBoxes(answer)
+        AddHandler Application.ThreadException, AddressOf Caught
         Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1)
         Start()
     End Sub
@@ -67,6 +70,15 @@ Public Class Lab
         login.btnlogin.PerformClick()
     End Sub
 
+    ' Lets the program handle its messages for a while, as it does between a user's clicks.
+    Public Shared Sub Pump(milliseconds As Integer)
+        Dim until = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     ' The first cell of a query on labdb.db.
     Public Shared Function Scalar(sql As String) As Object
         Using c As New SQLiteConnection("Data Source=" & Db & ";Version=3;"), cmd As New SQLiteCommand(sql, c)
@@ -75,8 +87,19 @@ Public Class Lab
         End Using
     End Function
 
+    ' Such an exception comes back with every message that follows, so it ends the test at once.
+    Private Sub Caught(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        Errors.Add(e.Exception)
+        Throw New InvalidOperationException("An exception reached the message loop.", e.Exception)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
-        Quit()
-        Boxes.Dispose()
+        Try
+            Quit()
+        Finally
+            RemoveHandler Application.ThreadException, AddressOf Caught
+            Boxes.Dispose()
+        End Try
+        Xunit.Assert.Empty(Errors)
     End Sub
 End Class

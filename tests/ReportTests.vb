@@ -42,9 +42,13 @@ Public Class ReportTests
         Return f.dgv1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Ref No.").Value.ToString).ToArray
     End Function
 
+    ' A user's click on a cell: the pointer goes there first, and the program goes on after it.
     Private Shared Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
+        Cursor.Position = grid.PointToScreen(grid.GetCellDisplayRectangle(col, row, False).Location + New Size(5, 5))
+        Lab.Pump(300)
         grid.CurrentCell = grid(col, row)
         grid.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
+        Lab.Pump(300)
     End Sub
 
     <Fact>
@@ -86,7 +90,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub List_OpensAnInvoiceInTheEntryForm()
+    Public Sub List_OpensOneInvoiceThenAnotherInTheEntryForm()
         Using lab = LoggedIn()
             Dim f = BillList()
             ClickCell(f.dgv1, 0, 1)
@@ -94,6 +98,11 @@ Public Class ReportTests
             Assert.True(entry.Visible)
             Assert.Equal({"1", "Ravi", "Shah"}, {entry.txtid.Text, entry.txtname.Text, entry.txtdoctor.Text})
             Assert.Equal(3, entry.dgv.Rows.Count)
+            ' The entry form covers the list: the user brings the list to the front again (Ctrl+F6).
+            f.Activate()
+            ClickCell(f.dgv1, 0, 0)
+            entry = Program.Forms.frmSalesInvoiceEntry
+            Assert.Equal({"2", "Sita", "Rao"}, {entry.txtid.Text, entry.txtname.Text, entry.txtdoctor.Text})
         End Using
     End Sub
 

@@ -1,8 +1,14 @@
 Public Class Dbsetup
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     ''A blank setting means labdb.db in the program folder
     Private Sub Dbsetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.MdiParent = MDIParent1
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
         txtserver.Text = My.Settings.server
     End Sub

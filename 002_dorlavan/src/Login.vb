@@ -11,6 +11,13 @@ Public Class Login
     Dim macid As String
     Dim appPath As String = My.Application.Info.DirectoryPath
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     Private Sub Login_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIParent1
         GlobalValues.PP_Create_Connection()

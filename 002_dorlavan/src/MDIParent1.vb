@@ -6,8 +6,6 @@ Public Class MDIParent1
         Dim disk As New System.Management.ManagementObject(String.Format("win32_logicaldisk.deviceid=""{0}:""", "C"))
         disk.Get()
         Me.Text = disk("VolumeSerialNumber").ToString()
-        ' Given before it shows: a form that takes its MDI parent in its own Load is loaded twice under Mono.
-        Login.MdiParent = Me
         Login.Show()
     End Sub
 
@@ -18,7 +16,6 @@ Public Class MDIParent1
     End Sub
 
     Private Sub TestEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestEntryToolStripMenuItem.Click
-        frmProductEntry.MdiParent = Me
         frmProductEntry.Show()
     End Sub
 

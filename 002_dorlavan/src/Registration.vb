@@ -6,6 +6,13 @@ Imports System.Management
 Public Class Registration
     Dim appPath As String = My.Application.Info.DirectoryPath
     Private constring As String
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     Private Sub Registration_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIParent1
         Me.FormBorderStyle = FormBorderStyle.FixedDialog

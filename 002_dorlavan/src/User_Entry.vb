@@ -1,7 +1,13 @@
 Public Class User_Entry
 
-    Private Sub User_Entry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
         Me.MdiParent = MDIParent1
+    End Sub
+
+    Private Sub User_Entry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
     End Sub
 

@@ -9,8 +9,14 @@ Imports System.Data.SQLite
 ''' </summary>
 Public Class autorefrange
 
-    Private Sub autorefrange_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
         Me.MdiParent = MDIParent1
+    End Sub
+
+    Private Sub autorefrange_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
     End Sub
 

@@ -3,8 +3,14 @@ Imports System.Data.SQLite
 
 Public Class docmastershort
 
-    Private Sub docmastershort_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
         Me.MdiParent = MDIParent1
+    End Sub
+
+    Private Sub docmastershort_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     ' Adds the referring doctor to tbldoctor, where the billing form's doctor search finds it.

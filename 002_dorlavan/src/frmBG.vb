@@ -1,8 +1,14 @@
 Public Class frmBG
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     ''Dashboard behind the child forms; Login fills its labels and enables the buttons of the user's rights
     Private Sub frmBG_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.MdiParent = MDIParent1
         ' Filling the window rather than maximized: under Mono a maximized child hangs the children
         ' opened after it that take their MDI parent in their own Load.
         Me.Dock = DockStyle.Fill
@@ -15,8 +21,6 @@ Public Class frmBG
     End Sub
 
     Private Sub f8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles f8.Click
-        ' Given before it shows: a form that takes its MDI parent in its own Load is loaded twice under Mono.
-        frmProductEntry.MdiParent = MDIParent1
         frmProductEntry.Show()
     End Sub
 

@@ -7,6 +7,13 @@ Public Class frmProductEntry
     Private daH As New SQLiteDataAdapter()
     Private da As New SQLiteDataAdapter()
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     ''' <summary>
     ''' The grid starts with one empty row, so a new test always has at least one detail row to
     ''' save.

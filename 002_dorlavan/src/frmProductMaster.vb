@@ -6,8 +6,14 @@ Option Compare Text
 ''' </summary>
 Public Class frmProductMaster
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     Private Sub frmProductMaster_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        MdiParent = MDIParent1
         FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
 
         PP_FillGrid(dgv1, "select testid,productname,hsn,price from tbltestheader order by productname")
@@ -21,10 +27,9 @@ Public Class frmProductMaster
         End If
 
         If e.ColumnIndex = 0 Then
-            ' Closing disposes the default instance, so Show opens a fresh entry form (given its MDI
-            ' parent first, as frmBG does) before the test is loaded into it.
+            ' Closing disposes the default instance, so Show opens a fresh entry form before the test
+            ' is loaded into it.
             frmProductEntry.Close()
-            frmProductEntry.MdiParent = MDIParent1
             frmProductEntry.Show()
             frmProductEntry.PP_Filldetails_TEST(dgv1.Rows(e.RowIndex).Cells(1).Value.ToString())
         End If

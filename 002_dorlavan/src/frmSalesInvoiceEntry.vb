@@ -15,6 +15,9 @@ Partial Public Class frmSalesInvoiceEntry
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
     End Sub
 
     'Form overrides dispose to clean up the component list.

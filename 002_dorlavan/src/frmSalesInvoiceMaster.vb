@@ -16,6 +16,13 @@ Public Class frmSalesInvoiceMaster
     Dim report As New Report
 
 
+    Public Sub New()
+        InitializeComponent()
+        ' Given before its window is made: under Mono a window moved under the MDI client afterwards
+        ' still gets messages once it is closed.
+        Me.MdiParent = MDIParent1
+    End Sub
+
     ''' <summary>
     ''' KeyPreview is set on the form, so the Escape handler below closes it even when a child
     ''' control has focus.
