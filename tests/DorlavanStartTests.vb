@@ -118,6 +118,20 @@ Public Class DorlavanStartTests
     End Sub
 
     <Fact>
+    Public Sub Settings_KeepTheirDefaultsWhenAJobSavesAnother()
+        Using lab As New Lab
+            ' The first run: no settings stored yet (Mono keeps them in the user.config of its own folder).
+            Dim folder = Type.GetType("System.Configuration.CustomizableFileSettingsProvider, System").GetField("userLocalPath", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+            File.Delete(Path.Combine(folder.GetValue(Nothing), "user.config"))
+            dorlavan.My.Settings.Reload()
+            UtilityTests.Click(Program.Forms.Login.LinkLabel1)
+            Program.Forms.Dbsetup.btnsave.PerformClick()
+            dorlavan.My.Settings.Reload()
+            Assert.Equal("0", dorlavan.My.Settings.agentfeature)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Registration_SavesTheFirmThenUpdatesIt()
         Using lab As New Lab
             lab.LogIn("admin", "admin")
