@@ -172,6 +172,34 @@ Public Class DorlavanStartTests
         End Using
     End Sub
 
+    ' The pdfupload programs running now (Mono runs each as "mono .../pdfupload.exe").
+    Private Shared Function PdfUploads() As List(Of Process)
+        Dim found As New List(Of Process)
+        For Each p In Process.GetProcesses()
+            Try
+                If File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("pdfupload.exe") Then found.Add(p)
+            Catch ex As IOException
+            End Try
+        Next
+        Return found
+    End Function
+
+    ' Login starts pdfupload when setting whatsapp is 1, and so does the WhatsApp menu it shows.
+    <Fact>
+    Public Sub WhatsApp_LoginAndItsMenuStartPdfuploadsThatStayUp()
+        Dim others = PdfUploads().Select(Function(p) p.Id).ToList
+        Using lab As New Lab
+            dorlavan.My.Settings.whatsapp = 1
+            lab.LogIn("admin", "admin")
+            Assert.True(lab.Main.whatsappmenu.Visible)
+            lab.Main.whatsappmenu.PerformClick()
+            Threading.Thread.Sleep(3000)
+            Dim started = PdfUploads().Where(Function(p) Not others.Contains(p.Id)).ToList
+            started.ForEach(Sub(p) p.Kill())
+            Assert.Equal(2, started.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Registration_OnlineActivation_EndsInTheCodesMessageWhenTheLicenceHostIsNotReached()
         Using lab As New Lab

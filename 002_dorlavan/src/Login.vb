@@ -306,7 +306,7 @@ Public Class Login
                 Dim es() As Process = Process.GetProcessesByName("pdfupload")
                 If es.Count > 0 Then
                 Else
-                    Process.Start(appPath & "\pdfupload.exe")
+                    Process.Start(IO.Path.Combine(appPath, "pdfupload.exe"))
                 End If
             Else
 

@@ -46,7 +46,7 @@ Public Class MDIParent1
     Private Sub whatsappmenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles whatsappmenu.Click
         Dim es() As Process = Process.GetProcessesByName("pdfupload")
         If es.Count = 0 Then
-            Process.Start(appPath & "\pdfupload.exe")
+            Process.Start(IO.Path.Combine(appPath, "pdfupload.exe"))
         End If
     End Sub
 End Class
