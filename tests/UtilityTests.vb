@@ -10,7 +10,7 @@ Public Class UtilityTests
     Private ReadOnly img As String = Path.Combine(appPath, "img")
 
     Private Shared Function LastCall(program As String) As String
-        Return File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "stubs", program & ".log")).Last
+        Return File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "bin", "stubs", program & ".log")).Last
     End Function
 
     Private Function Start() As utility.Form1
