@@ -93,6 +93,8 @@ Public Class BillingTests
             AddTest("HAEMOGLOBIN", 200)
             AddTest("BLOOD SUGAR", 350)
             Dim f = Bill("haemo", "sugar")
+            ' At the size it was laid out for, not scaled up to a font it does not have.
+            Assert.Equal(New Size(1340, 860), f.ClientSize)
             Dim id = f.txtid.Text
             Assert.Equal("550.0|550.0|Pending", Sql("select subtotal || '|' || total || '|' || status from tblSalesInvoiceHeader where id=@0", id))
             Assert.Equal("HAEMOGLOBIN:200.0,BLOOD SUGAR:350.0", Sql("select group_concat(productname || ':' || price) from tblSalesInvoiceDetails where headerid=@0 order by id", id))

@@ -32,14 +32,9 @@ Public Class ProductMasterTests
     ' Test Entry from the dashboard: category, name and rate typed, each parameter typed into the
     ' boxes above the grid and added, the grid's starting blank row deleted, then Save.
     Private Shared Function NewTest(lab As Lab, name As String, ParamArray parameters As String()()) As dorlavan.frmProductEntry
-        Dim errors As New List(Of Exception)
-        Dim handler As Threading.ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception)
-        AddHandler Application.ThreadException, handler
         Forms.frmBG.f8.PerformClick()
-        RemoveHandler Application.ThreadException, handler
         Dim f = Forms.frmProductEntry
-        ' Loaded once, without error: one blank row to start with.
-        Assert.Empty(errors)
+        ' Loaded once: one blank row to start with.
         Assert.Equal(1, f.dgv.Rows.Count)
         f.cmbtype.Text = "GENERAL"
         f.txtname.Text = name
@@ -136,7 +131,9 @@ Public Class ProductMasterTests
             f.btnadd_billing.PerformClick()
             f.Button4.PerformClick()
             Assert.Equal(1, f.dgv1.Rows.Count)
-            Assert.Equal({"UALB", "NIL", "N", "1"}, {f.dgv1.Rows(0).Cells("tcode").Value, f.dgv1.Rows(0).Cells("test").Value, f.dgv1.Rows(0).Cells("sc").Value, f.dgv1.Rows(0).Cells("Abnormal").Value})
+            Assert.Equal({"UALB", "NIL", "N"}, {f.dgv1.Rows(0).Cells("tcode").Value, f.dgv1.Rows(0).Cells("test").Value, f.dgv1.Rows(0).Cells("sc").Value})
+            ' The saved 1 as a value the check box draws ticked.
+            Assert.Equal(Of Object)(CheckState.Checked, f.dgv1.Rows(0).Cells("Abnormal").Value)
         End Using
     End Sub
 

@@ -243,6 +243,9 @@ Public Class frmProductEntry
             cbnewpage.CheckState = CInt(dt.Rows(0)("newpage").ToString())
 
             dgv.RowCount = 0
+            ' Set before the rows are added: under Mono, set after them, it leaves the rows too low for their text.
+            dgv.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
+            dgv.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
 
 
             For Each Row As DataRow In dt.Rows
@@ -265,8 +268,6 @@ Public Class frmProductEntry
             dt.Clear()
             ''Resize
             GlobalValues.PP_DGVAutoResize_Global(dgv)
-            dgv.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
-            dgv.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
         End If
     End Sub
 
@@ -577,6 +578,9 @@ Public Class frmProductEntry
         da.Fill(dt)
         If dt.Rows.Count <> 0 Then
             dgv1.RowCount = 0
+            ' Set before the rows are added: under Mono, set after them, it leaves the rows too low for their text.
+            dgv1.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
+            dgv1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
 
             For Each Row As DataRow In dt.Rows
                 With dgv1
@@ -584,15 +588,13 @@ Public Class frmProductEntry
                     .Rows(.Rows.Count - 1).Cells("test").Value = (Row("suname"))
                     .Rows(.Rows.Count - 1).Cells("tcode").Value = (Row("proid"))
                     .Rows(.Rows.Count - 1).Cells("sc").Value = (Row("susc"))
-                    .Rows(.Rows.Count - 1).Cells("abnormal").Value = (Row("abnormal"))
+                    .Rows(.Rows.Count - 1).Cells("abnormal").Value = CType(Val(Row("abnormal").ToString), CheckState)
                 End With
 
             Next
             dt.Clear()
             ''Resize
             GlobalValues.PP_DGVAutoResize_Global(dgv1)
-            dgv1.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
-            dgv1.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
         End If
     End Sub
 
@@ -609,6 +611,9 @@ Public Class frmProductEntry
         da.Fill(dt)
         If dt.Rows.Count <> 0 Then
             dgvrr.RowCount = 0
+            ' Set before the rows are added: under Mono, set after them, it leaves the rows too low for their text.
+            dgvrr.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
+            dgvrr.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
 
             For Each Row As DataRow In dt.Rows
                 With dgvrr
@@ -624,8 +629,6 @@ Public Class frmProductEntry
             dt.Clear()
             ''Resize
             GlobalValues.PP_DGVAutoResize_Global(dgvrr)
-            dgvrr.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
-            dgvrr.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders
         End If
     End Sub
 

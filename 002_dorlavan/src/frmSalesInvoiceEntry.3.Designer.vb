@@ -1233,8 +1233,7 @@ Partial Class frmSalesInvoiceEntry
         '
         'frmSalesInvoiceEntry
         '
-        Me.AutoScaleDimensions = New SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = AutoScaleMode.Font
+        Me.AutoScaleMode = AutoScaleMode.None
         Me.AutoScroll = True
         Me.ClientSize = New Size(1340, 860)
         Me.Controls.Add(Me.lstproduct)

@@ -27,7 +27,9 @@ Namespace Global.CrystalDecisions.Windows.Forms
 
         Public Sub New()
             Controls.Add(grid)
-            Controls.Add(New ToolStrip(printButton))
+            Dim bar As New ToolStrip
+            bar.Items.Add(printButton)
+            Controls.Add(bar)
         End Sub
 
         Public Property ReportSource As Object
