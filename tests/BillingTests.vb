@@ -175,6 +175,71 @@ Public Class BillingTests
     End Sub
 
     <Fact>
+    Public Sub Report_SaveAndNext_FromTheFirstOfTwoLines_SavesItAndOpensTheSecondLinesTests()
+        Using lab = LoggedIn()
+            ProductMasterTests.NewTest(lab, "CBC", {"HAEMOGLOBIN", "17", "HB"}).Close()
+            ProductMasterTests.NewTest(lab, "URINE", {"ALBUMIN", "0", "UALB"}).Close()
+            Dim f = Bill("cbc", "urine")
+            lab.Boxes.Seen.Clear()
+            ClickCell(f.dgv, 1, 0)
+            EditCell(f.dgv2, 4, 0, "13.5")
+            f.btnnext.PerformClick()
+            Assert.Equal("CBC:HAEMOGLOBIN:13.5", Sql("select group_concat(productname || ':' || val1 || ':' || val3) from tblreportdetails d, tblreportheader h, tblSalesInvoiceDetails l where d.reid=h.reid and h.billingid=l.id"))
+            Assert.Equal({"ALBUMIN", "2"}, {f.dgv2(2, 0).Value, f.txtrepno.Text})
+            Assert.Same(f.dgv2(4, 0), f.dgv2.CurrentCell)
+            Assert.Empty(lab.Boxes.Seen)
+        End Using
+    End Sub
+
+    ' Ranges by gender and age in days from the test's autorefrange form; a girl of 7 months (210 days),
+    ' billed once as typed in and again chosen from the patient search, gets hers.
+    <Fact>
+    Public Sub AutoRanges_SavedAndTakenByAgeInDaysForAPatientFromTheSearch()
+        Using lab = LoggedIn()
+            dorlavan.My.Settings.autorefrange = 0
+            Dim t = ProductMasterTests.NewTest(lab, "CBC", {"HAEMOGLOBIN", "17", "HB"})
+            UtilityTests.Click(t.LinkLabel7)
+            Dim a = Forms.autorefrange
+            a.cmbtestcode.Text = "HAEMOGLOBIN"
+            For Each r In {({"Female", "0", "365", "10 - 14 g/dl"}), ({"Male", "0", "365", "11 - 15 g/dl"}), ({"Female", "366", "36500", "12 - 15 g/dl"}), ({"Female", "0", "36500", "none"})}
+                a.cmbgender.Text = r(0)
+                a.txtdaysfrom.Text = r(1)
+                a.txtdaysto.Text = r(2)
+                a.txtrr.Text = r(3)
+                a.Button1.PerformClick()
+            Next
+            ClickCell(a.dgvrr, 0, 3)
+            lab.Boxes.Seen.Clear()
+            a.Button3.PerformClick()
+            Assert.Equal({"Data Saved."}, lab.Boxes.Seen)
+            a.Close()
+            t.Close()
+
+            Sql("insert into tbldoctor (docname) values ('DR. RAO')")
+            Forms.MDIParent1.BillingToolStripMenuItem.PerformClick()
+            Dim f = Forms.frmSalesInvoiceEntry
+            For Each name In {"BABY SITA", "baby"}
+                f.btnnew.PerformClick()
+                f.txtname.Text = name
+                If name = "baby" Then
+                    Pick(f.lstproduct)
+                Else
+                    f.cmbsex.Text = "Female"
+                    f.cmbdmy.Text = "Months"
+                    f.txtage.Text = "7"
+                End If
+                f.txtdoctor.Text = "rao"
+                Pick(f.lstdoctor)
+                f.txtproduct.Text = "cbc"
+                Pick(f.lststudent)
+                ClickCell(f.dgv, 1, 0)
+                Assert.Equal("10 - 14 g/dl", f.dgv2(6, 0).Value)
+            Next
+            Assert.Equal(1L, Sql("select count(*) from tblclient"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Report_LipidFormulas_DeriveLdlAndVldl()
         Using lab = LoggedIn()
             AddTest("LIPID PROFILE", 500, {"Cholesterol", "", "0", "200", "totcho"}, {"Triglycerides", "", "0", "150", "trigly"},

@@ -31,7 +31,7 @@ Public Class ProductMasterTests
 
     ' Test Entry from the dashboard: category, name and rate typed, each parameter typed into the
     ' boxes above the grid and added, the grid's starting blank row deleted, then Save.
-    Private Shared Function NewTest(lab As Lab, name As String, ParamArray parameters As String()()) As dorlavan.frmProductEntry
+    Friend Shared Function NewTest(lab As Lab, name As String, ParamArray parameters As String()()) As dorlavan.frmProductEntry
         Forms.frmBG.f8.PerformClick()
         Dim f = Forms.frmProductEntry
         ' Loaded once: one blank row to start with.
@@ -161,49 +161,6 @@ Public Class ProductMasterTests
             ClickCell(f.dgv, 0, 0)
             Assert.Equal(1, f.dgvrr.Rows.Count)
             Assert.Equal({"HB", "13 - 17 g/dl", "M", "17", "13"}, From c In {"proid", "rrname", "rrsc", "hi", "low"} Select f.dgvrr.Rows(0).Cells(c).Value)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub AutoRanges_SavedAndFoundByTheBillingLookup()
-        Using lab As New Lab
-            lab.LogIn("admin", "admin")
-            Dim f = NewTest(lab, "CBC", {"HAEMOGLOBIN", "17", "HB"}, {"PLATELETS", "450000", "PLT"})
-
-            UtilityTests.Click(f.LinkLabel7)
-            Dim a = Forms.autorefrange
-            Assert.True(a.Visible)
-            a.cmbtestcode.Text = "HAEMOGLOBIN"
-            For Each r In {({"Male", "0", "5000", "11 - 16 g/dl", "11", "16"}), ({"Male", "5001", "36500", "13 - 17 g/dl", "13", "17"}), ({"Female", "5001", "36500", "12 - 15 g/dl", "12", "15"})}
-                a.cmbgender.Text = r(0)
-                a.txtdaysfrom.Text = r(1)
-                a.txtdaysto.Text = r(2)
-                a.txtrr.Text = r(3)
-                a.txtlow.Text = r(4)
-                a.txthi.Text = r(5)
-                a.Button1.PerformClick()
-            Next
-            ClickCell(a.dgvrr, 0, 2)
-            lab.Boxes.Seen.Clear()
-            a.Button3.PerformClick()
-
-            Assert.Equal({"Data Saved."}, lab.Boxes.Seen)
-            ' The billing form's lookup, with the patient's gender and age in days as its text boxes hold them.
-            Dim lookup = "select refrange,hi,low FROM tblautorefrange where testcode=@testcode and gender= @gender and @agedays between daysfrom and daysto order by arrid desc limit 1"
-            For Each c In {("Male", "365", "11 - 16 g/dl"), ("Male", "10950", "13 - 17 g/dl"), ("Female", "10950", Nothing)}
-                Using con As New SQLiteConnection("Data Source=" & Lab.Db & ";Version=3;"), cmd As New SQLiteCommand(lookup, con)
-                    con.Open()
-                    cmd.Parameters.AddWithValue("@testcode", "HB")
-                    cmd.Parameters.AddWithValue("@gender", c.Item1)
-                    cmd.Parameters.AddWithValue("@agedays", c.Item2)
-                    Assert.Equal(c.Item3, cmd.ExecuteScalar())
-                End Using
-            Next
-            ' Opened again, the form lists what was saved.
-            a.Close()
-            UtilityTests.Click(f.LinkLabel7)
-            Assert.Equal({"HB|Male|0|5000|11 - 16 g/dl|11|16", "HB|Male|5001|36500|13 - 17 g/dl|13|17"},
-                         From r As DataGridViewRow In Forms.autorefrange.dgvrr.Rows Select String.Join("|", From i In Enumerable.Range(1, 7) Select r.Cells(i).Value))
         End Using
     End Sub
 

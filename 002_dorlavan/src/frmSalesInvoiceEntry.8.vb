@@ -260,24 +260,27 @@ Partial Public Class frmSalesInvoiceEntry
         dgv2.Refresh()
 
         dgv2.Enabled = True
-        ' If the selected invoice row is not the last, move to the next one and load its report.
-        If dgv.SelectedCells(0).RowIndex + 1 <> dgv.Rows.Count Then
-            dgv.Rows(dgv.SelectedCells(0).RowIndex + 1).Selected = True
-            dgv.Rows(dgv.SelectedCells(0).RowIndex - 1).Selected = False
+        ' If the current invoice row is not the last, move to the next one and load its report.
+        ' The line and its cells come from the current row: the order of SelectedCells differs
+        ' between Windows and Mono.
+        If dgv.CurrentCell.RowIndex + 1 <> dgv.Rows.Count Then
+            dgv.CurrentCell = dgv(dgv.CurrentCell.ColumnIndex, dgv.CurrentCell.RowIndex + 1)
+            dgv.Rows(dgv.CurrentCell.RowIndex).Selected = True
+            dgv.Rows(dgv.CurrentCell.RowIndex - 1).Selected = False
             Dim ds1 As New DataTable, sqlstring As String
             ' An existing report header means the report was saved before and is reloaded.
             ' Otherwise its tests are loaded fresh from column 3 and a new report number is
             ' assigned.
             sqlstring = "select billingid from tblreportheader where billingid=@billingid "
             daH.SelectCommand = New SQLiteCommand(sqlstring, con)
-            daH.SelectCommand.Parameters.AddWithValue("@billingid", Convert.ToString(dgv.SelectedCells(4).Value))
+            daH.SelectCommand.Parameters.AddWithValue("@billingid", Convert.ToString(dgv.CurrentRow.Cells(4).Value))
             daH.Fill(ds1)
             If ds1.Rows.Count <> 0 Then
-                Call PP_Filldetails_report(dgv.SelectedCells(4).Value)
+                Call PP_Filldetails_report(dgv.CurrentRow.Cells(4).Value)
             Else
                 ' A test id of 0 in column 3 means there are no tests to load.
-                If dgv.SelectedCells(3).Value <> 0 Then
-                    Call PP_Filldetails_test(dgv.SelectedCells(3).Value, dgv.SelectedCells(4).Value)
+                If dgv.CurrentRow.Cells(3).Value <> 0 Then
+                    Call PP_Filldetails_test(dgv.CurrentRow.Cells(3).Value, dgv.CurrentRow.Cells(4).Value)
                     Call PP_Repno()
                 End If
             End If

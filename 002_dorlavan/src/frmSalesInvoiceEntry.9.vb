@@ -87,7 +87,7 @@ Partial Public Class frmSalesInvoiceEntry
         End If
     End Sub
 
-    Private Sub cmbdmy_Leave(sender As Object, e As EventArgs) Handles cmbdmy.Leave
+    Private Sub cmbdmy_Leave(sender As Object, e As EventArgs) Handles cmbdmy.Leave, cmbdmy.SelectedIndexChanged
         PP_agetodays()
     End Sub
 
