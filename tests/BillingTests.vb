@@ -93,6 +93,8 @@ Public Class BillingTests
             AddTest("HAEMOGLOBIN", 200)
             AddTest("BLOOD SUGAR", 350)
             Dim f = Bill("haemo", "sugar")
+            ' Enter in the test list with no test chosen adds nothing.
+            Press(f.lststudent, Keys.Enter)
             ' At the size it was laid out for, not scaled up to a font it does not have.
             Assert.Equal(New Size(1340, 860), f.ClientSize)
             Dim id = f.txtid.Text
@@ -135,6 +137,10 @@ Public Class BillingTests
             Assert.Equal(150.0, Sql("select paidamount from tblSalesInvoiceHeader where id=@0", f.txtid.Text))
             Assert.Equal({"150", "50"}, {f.txtpaidamount_main.Text, f.txtbalance.Text})
             Assert.Equal({"Data Saved Successfully"}, lab.Boxes.Seen)
+            lab.Boxes.Answer = DialogResult.Yes
+            ClickCell(f.dgvt, 1, 0)
+            Assert.Equal(0.0, Sql("select paidamount from tblSalesInvoiceHeader where id=@0", f.txtid.Text))
+            Assert.Equal({"0", "200"}, {f.txtpaidamount_main.Text, f.txtbalance.Text})
         End Using
     End Sub
 
@@ -246,8 +252,10 @@ Public Class BillingTests
                     {"HDL", "", "0", "60", "hdlcho"}, {"LDL", "", "0", "100", "ldlcho"}, {"VLDL", "", "0", "30", "vldl"})
             Dim f = Bill("lipid")
             ClickCell(f.dgv, 1, 0)
-            EditCell(f.dgv2, 4, 0, "200")
+            ' Derived from the triglycerides while the other results are still blank.
             EditCell(f.dgv2, 4, 1, "150")
+            Assert.Equal("30", CStr(f.dgv2(4, 4).Value))
+            EditCell(f.dgv2, 4, 0, "200")
             EditCell(f.dgv2, 4, 2, "50")
             Assert.Equal({"120", "30"}, {CStr(f.dgv2(4, 3).Value), CStr(f.dgv2(4, 4).Value)})
         End Using
@@ -264,6 +272,35 @@ Public Class BillingTests
             Assert.StartsWith("Invalid value entered in Haemoglobin field.", lab.Boxes.Seen.Single)
             Assert.Equal(0L, Sql("select count(*) from tblreportheader"))
             Assert.Equal("Pending", Sql("select reporting from tblSalesInvoiceDetails"))
+            ' A save the database refuses leaves the report on screen.
+            EditCell(f.dgv2, 4, 0, "13.5")
+            Sql("create trigger refused before insert on tblreportdetails begin select raise(abort, 'disk full'); end")
+            f.btnnext.PerformClick()
+            Assert.StartsWith("Data Not Saved.", lab.Boxes.Seen.Last)
+            Assert.Equal({f.dgv(4, 0).Value.ToString, "13.5"}, {f.txtbillingid.Text, f.dgv2(4, 0).Value})
+        End Using
+    End Sub
+
+    ' The last result is typed, then Enter saves the report and goes on to the next line, a package's, which has no tests.
+    <Fact>
+    Public Sub Report_EnterOnTheLastResult_SavesAndGoesOnToAPackageLine()
+        Using lab = LoggedIn()
+            Dim a = AddTest("HAEMOGLOBIN", 200, {"Haemoglobin", "", "12", "16", "hb"}, {"Remarks", "", "0", "0", "rem"})
+            Sql("insert into tblpackage (packname,packrate,packtest) values ('FEVER PANEL',450,@0)", a)
+            Dim f = Bill("haemo")
+            ClickLink(f.LinkLabel5)
+            f.cmbpackage.SelectedIndex = 0
+            f.txtaddpack.PerformClick()
+            ClickCell(f.dgv, 1, 0)
+            EditCell(f.dgv2, 4, 0, "13.5")
+            f.dgv2.CurrentCell = f.dgv2(4, 1)
+            Raise(f.dgv2, "OnKeyPress", New KeyPressEventArgs("f"c))
+            Assert.Equal(0L, Sql("select count(*) from tblreportheader"))
+            EditCell(f.dgv2, 4, 1, "fasting")
+            Raise(f.dgv2, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
+            Assert.Equal("Haemoglobin:13.5,Remarks:fasting", Sql("select group_concat(val1 || ':' || val3) from tblreportdetails order by redid"))
+            Assert.Equal("FEVER PANEL", f.dgv.CurrentRow.Cells("productname").Value)
+            Assert.Equal(0, f.dgv2.RowCount)
         End Using
     End Sub
 
@@ -299,6 +336,22 @@ Public Class BillingTests
             f.txtname.Text = "ravi"
             Pick(f.lstproduct)
             Assert.Equal({"9800000002", "31", "Male"}, {f.txtmobile.Text, f.txtage.Text, f.cmbsex.Text})
+        End Using
+    End Sub
+
+    ' A patient stored without a mobile number is listed, found by name and kept when picked.
+    <Fact>
+    Public Sub Patient_WithoutAMobile_IsListedFoundAndKept()
+        Using lab = LoggedIn()
+            Sql("insert into tblclient (upid,clientname,age,sex,mobile) values ('U1','GOPAL','50','Male',NULL)")
+            Forms.frmBG.F1.PerformClick()
+            Dim f = Forms.frmSalesInvoiceEntry
+            f.txtname.Text = "x"
+            f.txtname.Text = ""
+            Assert.Equal("GOPAL", f.lstproduct.Items(0).SubItems(1).Text)
+            f.txtname.Text = "gopal"
+            Pick(f.lstproduct)
+            Assert.Equal("1", f.txtclientid.Text)
         End Using
     End Sub
 

@@ -16,6 +16,7 @@ Public Class DorlavanStartTests
         Using lab As New Lab
             Assert.Equal(SystemId(), lab.Main.Text)
             Assert.True(Program.Forms.Login.Visible)
+            Assert.Equal("", Program.Forms.Login.txtpassword.Text)
             Assert.Same(lab.Main, Program.Forms.Login.MdiParent)
             Assert.False(lab.Main.MenuStrip1.Visible)
             Assert.Equal(ConnectionState.Open, GlobalValues.con.State)

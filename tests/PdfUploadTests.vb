@@ -201,6 +201,20 @@ Public Class PdfUploadTests
         End Using
     End Sub
 
+    ' A missing export folder is logged on each tick, and the ticks go on.
+    <Fact>
+    Public Sub Tick_WithTheExportFolderMissing_LogsTheErrorAndGoesOn()
+        Using boxes As New MessageBoxes
+            Dim f = BehindTheKey()
+            settings.instance = Path.Combine(export, "missing")
+            f.Timer1.Enabled = True
+            PumpUntil(Function() f.txtnos.Text <> "")
+            Assert.StartsWith("Error: ", Log(f).First)
+            Assert.True(f.Timer1.Enabled)
+            f.Close()
+        End Using
+    End Sub
+
     ' The connection probe asks an address on the internet, which this machine does not reach.
     <Fact>
     Public Sub Tick_WhenOffline_LogsServerNotConnectedAndKeepsTheFiles()

@@ -97,6 +97,19 @@ Public Class ProductMasterTests
     End Sub
 
     <Fact>
+    Public Sub UpAndDown_WithNoParameterRows_DoNothing()
+        Using lab As New Lab
+            lab.LogIn("admin", "admin")
+            Forms.frmBG.f8.PerformClick()
+            Dim f = Forms.frmProductEntry
+            ClickCell(f.dgv, 1, 0)
+            UtilityTests.Click(f.LinkLabel3)
+            UtilityTests.Click(f.LinkLabel2)
+            Assert.Equal(0, f.dgv.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NonNumericMax_IsRefusedWithNothingWritten()
         Using lab As New Lab
             lab.LogIn("admin", "admin")

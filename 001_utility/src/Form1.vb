@@ -389,6 +389,7 @@ Public Class Form1
             ps.StartInfo = psi
             ps.Start()
             ps.WaitForExit()
+            If ps.ExitCode <> 0 Then Throw New Exception("tzutil exit code " & ps.ExitCode)
             TimeZoneInfo.ClearCachedData()
             ps.Close()
             mfrmArrWait.Finish()
@@ -396,7 +397,7 @@ Public Class Form1
         Catch ex As Exception
 
             mfrmArrWait.Finish()
-            MsgBox("Err")
+            Throw
 
         End Try
 

@@ -208,7 +208,7 @@ Module GlobalValues
         sq.SelectCommand = New SQLiteCommand("Select max (" & Sfield & ")  from " & sTable & "", con)
         sq.Fill(ds)
         If ds.Tables(0).Rows.Count > 0 Then
-            PP_GetCode = Val(ds.Tables(0).Rows(0)(0)) + 1
+            PP_GetCode = Val(ds.Tables(0).Rows(0)(0).ToString) + 1
         End If
 
         Return PP_GetCode
@@ -226,7 +226,7 @@ Module GlobalValues
             msg = "Your Data Saved Successfully"
         Catch ex As Exception
             msg = Err.Description.ToString
-            If Left(ex.Message, 35) = "Violation of PRIMARY KEY constraint" Then msg = "Sorry,Entered " + UniqueValue + " is always exist ! please change the value and try again.."
+            If InStr(ex.Message, "UNIQUE constraint failed") > 0 Then msg = "Sorry,Entered " + UniqueValue + " is always exist ! please change the value and try again.."
         End Try
         Return msg
     End Function
@@ -364,7 +364,7 @@ Module GlobalValues
         Dim da As SQLiteDataAdapter
         Dim ds As New DataSet
         da = New SQLiteDataAdapter
-        str = "select count(" & col & ") from " & tbl
+        str = "select max(" & col & ") from " & tbl
         da.SelectCommand = New SQLiteCommand(str, con)
         ds = New DataSet
         da.Fill(ds)
@@ -536,7 +536,7 @@ Module GlobalValues
         Try
             intAffectedRows = SQLiteCommand.ExecuteNonQuery()
         Catch e As Exception
-            intAffectedRows = CInt(e.ToString())
+            Throw e
         End Try
 
         Return intAffectedRows

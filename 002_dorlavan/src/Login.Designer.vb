@@ -132,7 +132,7 @@ Partial Class Login
         Me.txtpassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtpassword.Size = New System.Drawing.Size(241, 26)
         Me.txtpassword.TabIndex = 161
-        Me.txtpassword.Text = "123"
+        Me.txtpassword.Text = ""
         '
         'txtuser
         '

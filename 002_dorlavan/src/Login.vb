@@ -349,10 +349,14 @@ Public Class Login
                 .FileName = "utility.exe"
                 .WindowStyle = ProcessWindowStyle.Normal
                 ' With UseShellExecute set, "runas" requests elevation. If the user declines the
-                ' prompt, Process.Start throws.
+                ' prompt, Process.Start throws, and the reason is shown.
                 .Verb = "runas"
             End With
-            P1 = Process.Start(startInfo)
+            Try
+                P1 = Process.Start(startInfo)
+            Catch ex As System.ComponentModel.Win32Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+            End Try
         End If
     End Sub
 

@@ -406,7 +406,8 @@ Public Class frmProductEntry
 
     Private Sub dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv.CellClick
         ' Columns: 0 is Edit (hidden, reference ranges), 1 is delete, 2 is Column1 (hidden,
-        ' suggestions). Cells(11) is the testcode column.
+        ' suggestions). Cells(11) is the testcode column. A header click (row -1) does nothing.
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 1 Then
             dgv.Rows.Remove(dgv.Rows(e.RowIndex))
         ElseIf e.ColumnIndex = 2 Then
@@ -461,6 +462,7 @@ Public Class frmProductEntry
     Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         With dgv
             Dim RowCount As Integer = .Rows.Count
+            If .SelectedCells.Count = 0 Then Exit Sub
             Dim SelectedRowIndex As Integer = .SelectedCells(0).OwningRow.Index
             ' The last row cannot move down.
             If SelectedRowIndex = RowCount - 1 Then Exit Sub

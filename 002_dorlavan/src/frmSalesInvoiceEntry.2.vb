@@ -61,7 +61,7 @@ Partial Public Class frmSalesInvoiceEntry
             PP_add()
             txtproduct.Focus()
         Catch ex As Exception
-
+            MsgBox("Data Not Saved. " & ex.Message & "", MsgBoxStyle.Critical)
         End Try
 
     End Sub

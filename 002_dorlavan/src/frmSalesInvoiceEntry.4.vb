@@ -52,7 +52,7 @@ Partial Public Class frmSalesInvoiceEntry
 
     End Sub
     Private Sub lststudent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lststudent.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso lststudent.SelectedItems.Count <> 0 Then
 
             txtproductid.Text = lststudent.SelectedItems(0).SubItems(0).Text
             ' Setting txtproduct fires txtproduct_TextChanged, which refills lststudent with

@@ -15,9 +15,9 @@ Partial Public Class frmSalesInvoiceEntry
         If txtname.Text <> "" And txtname.Text <> "--Select--" Then
 
             ' The search runs against name and mobile joined into one string, so one box finds a
-            ' patient by either. A name or mobile that is NULL makes the joined value NULL, and
-            ' that client is not matched.
-            where = "WHERE clientname || mobile LIKE @search"
+            ' patient by either. A name or mobile that is NULL joins as empty text, so that client
+            ' is still matched.
+            where = "WHERE IFNULL(clientname, '') || IFNULL(mobile, '') LIKE @search"
             sql = "SELECT clientid, clientname, age, sex, mobile, upid FROM tblclient " & where & " ORDER BY clientname LIMIT 20"
             daH.SelectCommand = New SQLiteCommand(sql, con)
             daH.SelectCommand.Parameters.AddWithValue("@search", "%" + txtname.Text.Trim + "%")
@@ -30,10 +30,10 @@ Partial Public Class frmSalesInvoiceEntry
                         ' mobile. The Enter and double-click handlers read these indexes, so keep
                         ' the order in step.
                         .Items.Add(dth.Rows(i).Item("clientid"), 0)
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("clientname")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("clientname").ToString))
                         .Items(.Items.Count - 1).SubItems.Add(dth.Rows(i).Item("age"))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("sex")))
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile").ToString))
                     Next
                 End With
                 lstproduct.Visible = True
@@ -58,10 +58,10 @@ Partial Public Class frmSalesInvoiceEntry
                 With lstproduct
                     For i As Integer = 0 To dth.Rows.Count - 1
                         .Items.Add(dth.Rows(i).Item("clientid"), 0)
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("clientname")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("clientname").ToString))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("age")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("sex")))
-                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile")))
+                        .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile").ToString))
                     Next
                 End With
                 lstproduct.Visible = True
@@ -298,7 +298,9 @@ Partial Public Class frmSalesInvoiceEntry
 
 
     Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellClick
-        ' Column 0 deletes the line and column 1 opens its report or template.
+        ' Column 0 deletes the line and column 1 opens its report or template. A header click
+        ' (row -1) does neither.
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 0 Then
             Dim reply As String = MsgBox("Do you want delete test & report ?", MsgBoxStyle.YesNo)
             If reply = vbYes Then

@@ -11,7 +11,7 @@ Partial Public Class frmSalesInvoiceEntry
 
 #Region "Report"
 
-    Private Sub PP_SaveReport()
+    Private Function PP_SaveReport() As Boolean
         ' The transaction is opened before the Try so the Catch can roll it back. Header, detail
         ' rows and the invoice-line status are all written under it, so a failure leaves none of
         ' them changed.
@@ -149,14 +149,15 @@ Partial Public Class frmSalesInvoiceEntry
 
                 End If
             Next
-
+            Return True
         Catch ex As Exception
             tran.Rollback()
             MsgBox("Data Not Saved. " & ex.Message, MsgBoxStyle.Critical)
+            Return False
 
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' This runs inside the caller's transaction, so the delete is undone on rollback. It deletes
@@ -270,7 +271,7 @@ Partial Public Class frmSalesInvoiceEntry
 
         Next
 
-        PP_SaveReport()
+        If Not PP_SaveReport() Then Exit Sub
         btn = MsgBox("Data Saved. Do you want print report ?", MsgBoxStyle.YesNo)
         If btn = vbYes Then
             ' The open Print form is closed first, so the default instance used below is a fresh
@@ -318,7 +319,7 @@ Partial Public Class frmSalesInvoiceEntry
     Private Sub dgv2_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv2.CellClick
         ' Column 1 acts as a delete button. The removal reaches the database only on the next
         ' save, through the delete-and-reinsert in PP_SaveReport.
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = 1 AndAlso e.RowIndex >= 0 Then
             dgv2.Rows.Remove(dgv2.Rows(e.RowIndex))
 
         End If
@@ -433,7 +434,7 @@ Partial Public Class frmSalesInvoiceEntry
             PP_Filldetails(txtid.Text)
 
         Catch ex As Exception
-            MsgBox("ERROR")
+            MsgBox("ERROR. " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub

@@ -50,7 +50,7 @@ Partial Public Class frmSalesInvoiceEntry
             Dim WBC1 As Decimal
             Dim NEUTt As Decimal
             Dim TotChortt As Decimal
-            Dim LDL, HDL As Double
+            Dim LDL, HDL As Decimal
             Dim Trigly As Decimal
             Try
                 ' The checkbox is hidden here. It is shown again by the first pass when manual
@@ -63,8 +63,8 @@ Partial Public Class frmSalesInvoiceEntry
 
 
                         cbformula.Visible = 1
-                        ' Only DivideByZeroException is caught here. A zero Decimal divisor
-                        ' therefore leaves just that row unchanged, and the loop moves on to the
+                        ' A failure here, such as a zero Decimal divisor or a result that is not
+                        ' a number, leaves just that row unchanged, and the loop moves on to the
                         ' next row.
                         Try
                             ' Option Compare Text makes these code matches case-insensitive, so
@@ -88,7 +88,7 @@ Partial Public Class frmSalesInvoiceEntry
                             ElseIf dr.Cells(9).Value = "baso" Then
                                 Basp = Convert.ToDouble(dr.Cells(4).Value)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -148,7 +148,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "absbaso" Then
                                 dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -174,7 +174,7 @@ Partial Public Class frmSalesInvoiceEntry
                             ElseIf dr.Cells(9).Value = "baso" Then
                                 Basp = Convert.ToDouble(dr.Cells(4).Value)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -206,7 +206,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "absbaso" Then
                                 dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -245,9 +245,8 @@ Partial Public Class frmSalesInvoiceEntry
                             End If
 
                             If dr.Cells(9).Value = "chohdlr" Then
-                                ' HDL and LDL are Double, so these quotients are Double. A zero
-                                ' divisor puts Infinity or NaN in the cell instead of raising
-                                ' DivideByZeroException.
+                                ' HDL and LDL are Decimal, so a zero divisor raises
+                                ' DivideByZeroException and leaves the cell unchanged.
                                 dr.Cells(4).Value = Math.Round((TotChortt / HDL), 2)
                             End If
                             If dr.Cells(9).Value = "ldlhdlr" Then
@@ -259,7 +258,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "nonhdl" Then
                                 dr.Cells(4).Value = Math.Round((TotChortt - HDL), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
 
@@ -294,7 +293,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "urcr" Then
                                 dr.Cells(4).Value = Math.Round((UREA / CREAT), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
 
@@ -316,7 +315,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((28.7 * HBA1C) - 46.7, 2)
 
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
 
@@ -339,7 +338,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "isi" Then
                                 TSH = Convert.ToDouble(dr.Cells(4).Value)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
 
@@ -368,7 +367,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' cell keeps its old value.
                                 dr.Cells(4).Value = Math.Round(((FT4 / FT3) ^ TSH), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -395,7 +394,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 Albut = Convert.ToDouble(dr.Cells(4).Value)
                             End If
 
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
 
@@ -422,7 +421,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' leaves the cell unchanged.
                                 dr.Cells(4).Value = Math.Round((Albut / (Totpro - Albut)), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -445,7 +444,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "albu" Then
                                 Albut = Convert.ToDouble(dr.Cells(4).Value)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -459,7 +458,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "glub" Then
                                 dr.Cells(4).Value = Math.Round((Totpro - Albut), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -486,7 +485,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "indbili" Then
                                 dr.Cells(4).Value = Math.Round((totbili - BILI1), 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -511,7 +510,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' and leaves the cell as it was.
                                 dr.Cells(4).Value = Math.Round(ESR1 / ESR2, 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -538,7 +537,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' For example, three 3 and four 4 give 0.75.
                                 dr.Cells(4).Value = Math.Round(FT3 / FT4, 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -562,7 +561,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' esr1 10 and esr2 20 give (10 + 10) / 2 = 10.00.
                                 dr.Cells(4).Value = Math.Round((ESR1 + (ESR2 / 2)) / 2, 2)
                             End If
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If
@@ -585,7 +584,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((hb1 * 6.9), 0)
                             End If
 
-                        Catch ex As DivideByZeroException
+                        Catch ex As Exception
 
                         End Try
                     End If

@@ -243,7 +243,8 @@ Partial Public Class frmSalesInvoiceEntry
             MsgBox("No Data Found.")
             Exit Sub
         End If
-        PP_SaveReport()
+        ' A report that was not saved stays on screen.
+        If Not PP_SaveReport() Then Exit Sub
         ' The current time is shown in the machine's culture format.
         txtreportingdate.Text = Date.Now
         txtheading.Clear()
@@ -285,8 +286,8 @@ Partial Public Class frmSalesInvoiceEntry
                 End If
             End If
             dgv2.Select()
-            ' Column 4 of the first row is where results are typed.
-            dgv2.CurrentCell = dgv2.Item(4, 0)
+            ' Column 4 of the first row is where results are typed, when the line has tests.
+            If dgv2.RowCount <> 0 Then dgv2.CurrentCell = dgv2.Item(4, 0)
         Else
             Dim p1 As String
             p1 = MsgBox("Do You Want To Print All Reports?", vbYesNo)
@@ -387,9 +388,9 @@ Partial Public Class frmSalesInvoiceEntry
         GroupBox2.Visible = False
     End Sub
     Private Sub dgv2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgv2.KeyPress
-        ' Any key press while the selection is on the last row of the results runs the same
-        ' save-and-advance as the Next button, so typing in the last result cell saves the report.
-        If dgv2.SelectedCells(0).RowIndex + 1 = dgv2.Rows.Count Then
+        ' Enter while the selection is on the last row of the results runs the same
+        ' save-and-advance as the Next button, so the last result is typed before the report is saved.
+        If e.KeyChar = ChrW(Keys.Enter) AndAlso dgv2.SelectedCells(0).RowIndex + 1 = dgv2.Rows.Count Then
             btnnext_Click(sender, e)
         End If
     End Sub

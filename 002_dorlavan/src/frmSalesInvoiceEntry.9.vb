@@ -237,6 +237,7 @@ Partial Public Class frmSalesInvoiceEntry
         Panel3.Visible = False
     End Sub
     Private Sub dgvt_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvt.CellClick
+        If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 0 Then
             If MDIParent1.Label3.Text.Contains("admin") Then
                 ' Loading the receipt id into txttid makes the next save update this receipt
@@ -272,7 +273,14 @@ Partial Public Class frmSalesInvoiceEntry
             da.DeleteCommand.Parameters.AddWithValue("@rh_id", id)
             da.DeleteCommand.ExecuteNonQuery()
             MsgBox("Data Deleted Successfully")
+            ' The reload sums the receipts left; with none left the paid total is 0.
+            txtpaidamount_main.Text = 0
             Fill_dgvbilling()
+            sql = "update tblSalesInvoiceHeader set paidamount=@paidamount where id=@id"
+            daH.UpdateCommand = New SQLiteCommand(sql, GlobalValues.con)
+            daH.UpdateCommand.Parameters.AddWithValue("@paidamount", txtpaidamount_main.Text)
+            daH.UpdateCommand.Parameters.AddWithValue("@id", txtid.Text)
+            daH.UpdateCommand.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("Data Not Deleted !")
         End Try

@@ -91,7 +91,14 @@ Public Class Form1
         End
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Dim files As List(Of String) = Directory.EnumerateFiles(My.Settings.instance, "*.pdf").ToList
+        Dim files As List(Of String)
+        ' A missing or unreachable export folder is logged, and the next tick looks again.
+        Try
+            files = Directory.EnumerateFiles(My.Settings.instance, "*.pdf").ToList
+        Catch ex As Exception
+            SafeAppend("Error: " & ex.Message)
+            Return
+        End Try
         If files.Count = 0 Then
             Return
         End If
@@ -107,13 +114,14 @@ Public Class Form1
         Timer1.Enabled = False
         Task.Factory.StartNew(Sub() UploadPdfs(files))
     End Sub
+    ' This runs on a task's thread, so the user and password boxes are read on the UI thread.
     Private Sub UploadPdfs(files As List(Of String))
         Try
             Dim ftpOptions As New SessionOptions With {
                     .Protocol = Protocol.Ftp,
                     .HostName = My.Settings.server,
-                    .UserName = txtftpid.Text,
-                    .Password = txtftppassword.Text
+                    .UserName = Invoke(New Func(Of String)(Function() txtftpid.Text)),
+                    .Password = Invoke(New Func(Of String)(Function() txtftppassword.Text))
             }
             ' An Explicit value of 0 means "Disable Explicit Mode" is unchecked, so explicit FTPS
             ' is the default.
