@@ -505,7 +505,7 @@ Public Class frmProductEntry
     End Sub
 
     Private Sub dgv1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv1.CellClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             dgv1.Rows.Remove(dgv1.Rows(e.RowIndex))
         End If
     End Sub
@@ -564,7 +564,7 @@ Public Class frmProductEntry
     End Sub
 
     Private Sub dgvrr_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvrr.CellClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             dgvrr.Rows.Remove(dgvrr.Rows(e.RowIndex))
         End If
     End Sub

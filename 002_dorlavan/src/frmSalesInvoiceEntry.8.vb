@@ -314,7 +314,7 @@ Partial Public Class frmSalesInvoiceEntry
     Private Sub dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv.CellDoubleClick
         ' Only a double-click on the price column (7) opens the price editor. Column 4 holds the
         ' invoice detail id that the update targets.
-        If e.ColumnIndex = 7 Then
+        If e.ColumnIndex = 7 AndAlso e.RowIndex >= 0 Then
             txtprice.Text = dgv.Rows(e.RowIndex).Cells(7).Value
             txtdid.Text = dgv.Rows(e.RowIndex).Cells(4).Value
             gbpricechange.Visible = True
