@@ -4,7 +4,7 @@ Imports System.Security.Principal
 Imports System.Timers
 Imports System.Drawing.Printing
 Imports System.Security.AccessControl
-Imports microsoft.win32
+Imports Microsoft.Win32
 Imports System.ServiceProcess
 
 
@@ -108,7 +108,7 @@ Public Class Form1
         Try
             objLoadThread.Start()
 
-            Dim psi As New ProcessStartInfo("cmd.exe")
+            Dim psi As New ProcessStartInfo()
             If Environment.Is64BitOperatingSystem Then
                 psi.FileName = txtdatapath.Text & "\SQLEXPR_x64_ENU.exe"
             Else
@@ -147,7 +147,7 @@ Public Class Form1
         Try
             objLoadThread.Start()
 
-            Dim psi As New ProcessStartInfo("cmd.exe")
+            Dim psi As New ProcessStartInfo()
 
             psi.FileName = "msiexec.exe"
             psi.Arguments = "/i """ & txtdatapath.Text & "\CRRuntime_32bit_13_0_20.msi"" /qb"
@@ -378,7 +378,7 @@ Public Class Form1
 
             objLoadThread.Start()
 
-            Dim psi As New ProcessStartInfo("cmd.exe")
+            Dim psi As New ProcessStartInfo()
             psi.FileName = "tzutil.exe"
             psi.Arguments = "/s """ & timeZoneId & """"
             psi.UseShellExecute = False
