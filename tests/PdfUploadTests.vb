@@ -84,7 +84,7 @@ Public Class PdfUploadTests
     End Sub
 
     Private Shared Function Log(f As pdfupload.Form1) As String()
-        Return f.txtnos.Lines.Where(Function(line) line <> "").ToArray
+        Return f.txtlog.Lines.Where(Function(line) line <> "").ToArray
     End Function
 
     <Fact>
@@ -128,7 +128,7 @@ Public Class PdfUploadTests
                         f.txtfooter.Text = "typed-key"
                         f.txtexportpath.Text = export
                         f.cmbftpserver.Text = Environment.GetEnvironmentVariable("FTPHOST")
-                        f.cb.Checked = True
+                        f.chkexplicit.Checked = True
                         f.CheckBox1.Checked = True
                         boxes.Seen.Clear()
                         boxes.Answer = DialogResult.None
@@ -208,7 +208,7 @@ Public Class PdfUploadTests
             Dim f = BehindTheKey()
             settings.instance = Path.Combine(export, "missing")
             f.Timer1.Enabled = True
-            PumpUntil(Function() f.txtnos.Text <> "")
+            PumpUntil(Function() f.txtlog.Text <> "")
             Assert.StartsWith("Error: ", Log(f).First)
             Assert.True(f.Timer1.Enabled)
             f.Close()
@@ -222,7 +222,7 @@ Public Class PdfUploadTests
         Using boxes As New MessageBoxes
             Dim f = BehindTheKey()
             f.Timer1.Enabled = True
-            PumpUntil(Function() f.txtnos.Text <> "")
+            PumpUntil(Function() f.txtlog.Text <> "")
             Assert.Equal("Server not connected.", Log(f).First.Trim)
             Assert.True(File.Exists(Path.Combine(export, "1.pdf")))
             Assert.True(f.Timer1.Enabled)

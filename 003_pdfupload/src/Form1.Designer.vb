@@ -25,12 +25,12 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.txtnos = New System.Windows.Forms.TextBox()
+        Me.txtlog = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.cb = New System.Windows.Forms.CheckBox()
+        Me.chkexplicit = New System.Windows.Forms.CheckBox()
         Me.cmbftpserver = New System.Windows.Forms.ComboBox()
         Me.txtftppassword = New System.Windows.Forms.Label()
         Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
@@ -52,7 +52,7 @@ Partial Class Form1
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Controls.Add(Me.txtnos)
+        Me.GroupBox1.Controls.Add(Me.txtlog)
         Me.GroupBox1.Enabled = False
         Me.GroupBox1.Location = New System.Drawing.Point(4, 0)
         Me.GroupBox1.Name = "GroupBox1"
@@ -69,15 +69,15 @@ Partial Class Form1
         Me.Label3.TabIndex = 492
         Me.Label3.Text = "Upload Response Code 01"
         '
-        'txtnos
+        'txtlog
         '
-        Me.txtnos.Font = New System.Drawing.Font("Calibri", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtnos.Location = New System.Drawing.Point(9, 39)
-        Me.txtnos.Multiline = True
-        Me.txtnos.Name = "txtnos"
-        Me.txtnos.ReadOnly = True
-        Me.txtnos.Size = New System.Drawing.Size(538, 250)
-        Me.txtnos.TabIndex = 491
+        Me.txtlog.Font = New System.Drawing.Font("Calibri", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtlog.Location = New System.Drawing.Point(9, 39)
+        Me.txtlog.Multiline = True
+        Me.txtlog.Name = "txtlog"
+        Me.txtlog.ReadOnly = True
+        Me.txtlog.Size = New System.Drawing.Size(538, 250)
+        Me.txtlog.TabIndex = 491
         '
         'Label1
         '
@@ -94,7 +94,7 @@ Partial Class Form1
         '
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.Panel1.Controls.Add(Me.CheckBox1)
-        Me.Panel1.Controls.Add(Me.cb)
+        Me.Panel1.Controls.Add(Me.chkexplicit)
         Me.Panel1.Controls.Add(Me.cmbftpserver)
         Me.Panel1.Controls.Add(Me.txtftppassword)
         Me.Panel1.Controls.Add(Me.LinkLabel3)
@@ -125,17 +125,17 @@ Partial Class Form1
         Me.CheckBox1.Text = "Disable Auto QR Config."
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
-        'cb
+        'chkexplicit
         '
-        Me.cb.AutoSize = True
-        Me.cb.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cb.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
-        Me.cb.Location = New System.Drawing.Point(23, 16)
-        Me.cb.Name = "cb"
-        Me.cb.Size = New System.Drawing.Size(160, 22)
-        Me.cb.TabIndex = 493
-        Me.cb.Text = "Disable Explicit Mode"
-        Me.cb.UseVisualStyleBackColor = True
+        Me.chkexplicit.AutoSize = True
+        Me.chkexplicit.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkexplicit.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.chkexplicit.Location = New System.Drawing.Point(23, 16)
+        Me.chkexplicit.Name = "chkexplicit"
+        Me.chkexplicit.Size = New System.Drawing.Size(160, 22)
+        Me.chkexplicit.TabIndex = 493
+        Me.chkexplicit.Text = "Disable Explicit Mode"
+        Me.chkexplicit.UseVisualStyleBackColor = True
         '
         'cmbftpserver
         '
@@ -298,7 +298,7 @@ Partial Class Form1
     Friend WithEvents lblvalidity As System.Windows.Forms.Label
     Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
     Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
-    Friend WithEvents txtnos As System.Windows.Forms.TextBox
+    Friend WithEvents txtlog As System.Windows.Forms.TextBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents txtexportpath As System.Windows.Forms.TextBox
     Friend WithEvents Button5 As System.Windows.Forms.Button
@@ -308,7 +308,7 @@ Partial Class Form1
     Friend WithEvents txtftppassword As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents cmbftpserver As System.Windows.Forms.ComboBox
-    Friend WithEvents cb As System.Windows.Forms.CheckBox
+    Friend WithEvents chkexplicit As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 
 End Class

@@ -43,7 +43,7 @@ Public Class Form1
             txtftpid.Text = dataArray(3)
             txtftppassword.Text = dataArray(4)
             cmbftpserver.Text = My.Settings.server
-            cb.CheckState = My.Settings.Explicit
+            chkexplicit.CheckState = My.Settings.Explicit
             CheckBox1.CheckState = My.Settings.qrconfig
         Catch ex As Exception
             lblvalidity.Text = DateTime.Now
@@ -83,7 +83,7 @@ Public Class Form1
         My.Settings.ackey = txtfooter.Text
         My.Settings.instance = txtexportpath.Text
         My.Settings.server = cmbftpserver.Text
-        My.Settings.Explicit = cb.CheckState
+        My.Settings.Explicit = chkexplicit.CheckState
         My.Settings.qrconfig = CheckBox1.CheckState
         My.Settings.Save()
         ' Form1_Load is the only place these settings are applied, so the program exits here.
@@ -138,7 +138,6 @@ Public Class Form1
                     }
 
                 For Each pdfFile As String In files
-                    Dim filename = Path.GetFileName(pdfFile)
                     ' Each machine uploads into a remote folder named after its volume serial.
                     Dim location = "/" & volsno & "/"
                     Dim result = ftpSession.PutFiles(pdfFile, location, False, options)
@@ -166,11 +165,11 @@ Public Class Form1
     ''' This runs on the upload task's thread, so text is marshalled to the UI thread.
     ''' </summary>
     Private Sub SafeAppend(msg As String)
-        If txtnos.InvokeRequired Then
-            txtnos.BeginInvoke(New Action(Of String)(AddressOf SafeAppend), msg)
+        If txtlog.InvokeRequired Then
+            txtlog.BeginInvoke(New Action(Of String)(AddressOf SafeAppend), msg)
             Return
         End If
-        txtnos.AppendText(msg & Environment.NewLine)
+        txtlog.AppendText(msg & Environment.NewLine)
     End Sub
     Private Sub SafeEnableTimer()
 
