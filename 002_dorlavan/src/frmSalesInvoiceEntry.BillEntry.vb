@@ -56,7 +56,7 @@ Partial Public Class frmSalesInvoiceEntry
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
+    Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
         Try
             PP_add()
             txtproduct.Focus()
@@ -186,7 +186,7 @@ Partial Public Class frmSalesInvoiceEntry
 
 
 
-    Private Sub TextBox9_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtmobile.KeyPress
+    Private Sub txtmobile_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtmobile.KeyPress
         ' Allows digits, backspace (code 8), and one "." or "," only while the text has neither.
         ' Text that is pasted in is not filtered here.
         e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or ((e.KeyChar = "." Or e.KeyChar = ",") And (sender.Text.IndexOf(".") = -1 And sender.Text.IndexOf(",") = -1)))
@@ -204,7 +204,7 @@ Partial Public Class frmSalesInvoiceEntry
         e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or ((e.KeyChar = "." Or e.KeyChar = ",") And (sender.Text.IndexOf(".") = -1 And sender.Text.IndexOf(",") = -1)))
     End Sub
 
-    Private Sub txtpayment_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtpaidamount_main.KeyPress
+    Private Sub txtpaidamount_main_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtpaidamount_main.KeyPress
         e.Handled = Not (Char.IsDigit(e.KeyChar) Or Asc(e.KeyChar) = 8 Or ((e.KeyChar = "." Or e.KeyChar = ",") And (sender.Text.IndexOf(".") = -1 And sender.Text.IndexOf(",") = -1)))
     End Sub
 

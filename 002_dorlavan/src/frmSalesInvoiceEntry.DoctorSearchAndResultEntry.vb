@@ -297,7 +297,7 @@ Partial Public Class frmSalesInvoiceEntry
                 For Each p As DataGridViewRow In dgv.Rows
                     p.Cells("slt").Value = True
                 Next
-                Button11_Click(sender, e)
+                btnreprint_Click(sender, e)
             End If
         End If
     End Sub

@@ -333,9 +333,9 @@ Partial Public Class frmSalesInvoiceEntry
                 txtproduct.Text = dt.Rows(0)("productname").ToString
                 txtdesc.Text = dt.Rows(0)("type").ToString
                 txtprice.Text = dt.Rows(0)("price").ToString
-                ' Button1_Click runs while the four test fields hold the looked-up values. They
+                ' btnadd_Click runs while the four test fields hold the looked-up values. They
                 ' must stay filled until it returns, because they are cleared right after.
-                Button1_Click(sender, e)
+                btnadd_Click(sender, e)
                 txtproductid.Clear()
                 txtproduct.Clear()
                 txtdesc.Clear()

@@ -411,7 +411,7 @@ Partial Public Class frmSalesInvoiceEntry
 
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles btnreprint.Click
+    Private Sub btnreprint_Click(sender As Object, e As EventArgs) Handles btnreprint.Click
         GlobalValues.check_validity(txtdate.Text)
         Dim bil As String = "0"
         For i As Integer = 0 To dgv.RowCount - 1

@@ -443,7 +443,7 @@ Partial Public Class frmSalesInvoiceEntry
         GroupBox5.Visible = True
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpackclose.Click
+    Private Sub btnpackclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpackclose.Click
         GroupBox5.Visible = False
     End Sub
 

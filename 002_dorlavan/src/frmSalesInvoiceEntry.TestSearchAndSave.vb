@@ -61,15 +61,15 @@ Partial Public Class frmSalesInvoiceEntry
             GroupBox2.Visible = False
 
             ' txtproductid is set first so its TextChanged handler has already loaded type, unit
-            ' and price before Button1_Click runs.
-            Button1_Click(sender, e)
+            ' and price before btnadd_Click runs.
+            btnadd_Click(sender, e)
         End If
     End Sub
     Private Sub lststudent_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lststudent.MouseClick
         txtproductid.Text = lststudent.SelectedItems(0).SubItems(0).Text
         txtproduct.Text = lststudent.FocusedItem.SubItems(1).Text
         GroupBox2.Visible = False
-        Button1_Click(sender, e)
+        btnadd_Click(sender, e)
 
     End Sub
     Private Sub lststudent_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lststudent.MouseDoubleClick

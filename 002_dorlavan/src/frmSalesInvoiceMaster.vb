@@ -102,7 +102,7 @@ Public Class frmSalesInvoiceMaster
         Me.Close()
 
     End Sub
-    Private Sub dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv1.CellClick
+    Private Sub dgv1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv1.CellClick
 
         Dim sql As String
 
@@ -250,7 +250,7 @@ Public Class frmSalesInvoiceMaster
         If dt.Rows.Count <> 0 Then
             dgv1.DataSource = dt
 
-            ' Hides b.id, which dgv_CellClick still reads.
+            ' Hides b.id, which dgv1_CellClick still reads.
             dgv1.Columns(3).Visible = False
             PP_DGVAutoResize_Global(dgv1)
             dgv1.Visible = True
