@@ -82,7 +82,7 @@ Public Class BillingTests
         Pick(f.lstdoctor)
         For Each t In tests
             f.txtproduct.Text = t
-            Pick(f.lststudent)
+            Pick(f.lsttest)
         Next
         Return f
     End Function
@@ -94,7 +94,7 @@ Public Class BillingTests
             AddTest("BLOOD SUGAR", 350)
             Dim f = Bill("haemo", "sugar")
             ' Enter in the test list with no test chosen adds nothing.
-            Press(f.lststudent, Keys.Enter)
+            Press(f.lsttest, Keys.Enter)
             ' At the size it was laid out for, not scaled up to a font it does not have.
             Assert.Equal(New Size(1340, 860), f.ClientSize)
             Dim id = f.txtid.Text
@@ -228,7 +228,7 @@ Public Class BillingTests
                 f.btnnew.PerformClick()
                 f.txtname.Text = name
                 If name = "baby" Then
-                    Pick(f.lstproduct)
+                    Pick(f.lstpatient)
                 Else
                     f.cmbsex.Text = "Female"
                     f.cmbdmy.Text = "Months"
@@ -237,7 +237,7 @@ Public Class BillingTests
                 f.txtdoctor.Text = "rao"
                 Pick(f.lstdoctor)
                 f.txtproduct.Text = "cbc"
-                Pick(f.lststudent)
+                Pick(f.lsttest)
                 ClickCell(f.dgv, 1, 0)
                 Assert.Equal("10 - 14 g/dl", f.dgv2(6, 0).Value)
             Next
@@ -334,7 +334,7 @@ Public Class BillingTests
             Assert.Equal("RAVI KUMAR/31/9800000002", Sql("select group_concat(clientname || '/' || age || '/' || mobile) from tblclient"))
             f.btnnew.PerformClick()
             f.txtname.Text = "ravi"
-            Pick(f.lstproduct)
+            Pick(f.lstpatient)
             Assert.Equal({"9800000002", "31", "Male"}, {f.txtmobile.Text, f.txtage.Text, f.cmbsex.Text})
         End Using
     End Sub
@@ -348,9 +348,9 @@ Public Class BillingTests
             Dim f = Forms.frmSalesInvoiceEntry
             f.txtname.Text = "x"
             f.txtname.Text = ""
-            Assert.Equal("GOPAL", f.lstproduct.Items(0).SubItems(1).Text)
+            Assert.Equal("GOPAL", f.lstpatient.Items(0).SubItems(1).Text)
             f.txtname.Text = "gopal"
-            Pick(f.lstproduct)
+            Pick(f.lstpatient)
             Assert.Equal("1", f.txtclientid.Text)
         End Using
     End Sub

@@ -79,9 +79,9 @@ Public Class ReportTests
             Lab.Scalar("INSERT INTO tblclient (upid, clientname, age, sex, mobile) VALUES ('U3', 'Sitaram', '50', 'Male', '333')")
             Dim f = BillList()
             f.txtname.Text = "sita"
-            Assert.Equal({"SITA", "SITARAM"}, f.lstproduct.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
-            f.lstproduct.Items(0).Selected = True
-            f.lstproduct.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.lstproduct, {New KeyEventArgs(Keys.Enter)})
+            Assert.Equal({"SITA", "SITARAM"}, f.lstpatient.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            f.lstpatient.Items(0).Selected = True
+            f.lstpatient.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.lstpatient, {New KeyEventArgs(Keys.Enter)})
             Assert.Equal({"2", "SITA"}, {f.txtclientid.Text, f.txtname.Text})
             f.CheckBox3.Checked = True
             f.btnSearch.PerformClick()

@@ -212,8 +212,8 @@ Partial Public Class frmSalesInvoiceEntry
     Private Sub txtname_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtname.Leave
         ' Keeps the list open when focus moves into it, so a click on a suggestion can still
         ' select it.
-        If lstproduct.Focused Then Exit Sub
-        lstproduct.Visible = False
+        If lstpatient.Focused Then Exit Sub
+        lstpatient.Visible = False
     End Sub
 
     Private Sub PP_Clearall()
@@ -274,7 +274,7 @@ Partial Public Class frmSalesInvoiceEntry
         txtdocid.Clear()
         txtdoctor.Clear()
         Panel2.Enabled = True
-        lstproduct.Visible = False
+        lstpatient.Visible = False
         lstdoctor.Visible = False
         lstagent.Visible = False
 

@@ -5,11 +5,11 @@ Partial Class frmSalesInvoiceEntry
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lstproduct = New ListView()
+        Me.lstpatient = New ListView()
         Me.lstdoctor = New ListView()
         Me.lstagent = New ListView()
         Me.GroupBox2 = New GroupBox()
-        Me.lststudent = New ListView()
+        Me.lsttest = New ListView()
         Me.LinkLabel9 = New LinkLabel()
         Me.GroupBox5 = New GroupBox()
         Me.cmbpackage = New ComboBox()
@@ -221,15 +221,15 @@ Partial Class frmSalesInvoiceEntry
         CType(Me.dgvt, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgv4, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        'lstproduct
-        Me.lstproduct.Visible = False
-        Me.lstproduct.Columns.AddRange(New ColumnHeader() {Me.id, Me.Name1, Me.age, Me.sex, Me.Mobile})
-        Me.lstproduct.FullRowSelect = True
-        Me.lstproduct.HideSelection = False
-        Me.lstproduct.View = View.Details
-        Me.lstproduct.Location = New Point(135, 65)
-        Me.lstproduct.Name = "lstproduct"
-        Me.lstproduct.Size = New Size(520, 160)
+        'lstpatient
+        Me.lstpatient.Visible = False
+        Me.lstpatient.Columns.AddRange(New ColumnHeader() {Me.id, Me.Name1, Me.age, Me.sex, Me.Mobile})
+        Me.lstpatient.FullRowSelect = True
+        Me.lstpatient.HideSelection = False
+        Me.lstpatient.View = View.Details
+        Me.lstpatient.Location = New Point(135, 65)
+        Me.lstpatient.Name = "lstpatient"
+        Me.lstpatient.Size = New Size(520, 160)
         'lstdoctor
         Me.lstdoctor.Visible = False
         Me.lstdoctor.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader4, Me.doc})
@@ -250,20 +250,20 @@ Partial Class frmSalesInvoiceEntry
         Me.lstagent.Size = New Size(250, 150)
         'GroupBox2
         Me.GroupBox2.Visible = False
-        Me.GroupBox2.Controls.Add(Me.lststudent)
+        Me.GroupBox2.Controls.Add(Me.lsttest)
         Me.GroupBox2.Controls.Add(Me.LinkLabel9)
         Me.GroupBox2.Location = New Point(60, 180)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New Size(480, 220)
         Me.GroupBox2.Text = "Tests"
-        'lststudent
-        Me.lststudent.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader1, Me.ColumnHeader3})
-        Me.lststudent.FullRowSelect = True
-        Me.lststudent.HideSelection = False
-        Me.lststudent.View = View.Details
-        Me.lststudent.Location = New Point(6, 20)
-        Me.lststudent.Name = "lststudent"
-        Me.lststudent.Size = New Size(468, 170)
+        'lsttest
+        Me.lsttest.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader1, Me.ColumnHeader3})
+        Me.lsttest.FullRowSelect = True
+        Me.lsttest.HideSelection = False
+        Me.lsttest.View = View.Details
+        Me.lsttest.Location = New Point(6, 20)
+        Me.lsttest.Name = "lsttest"
+        Me.lsttest.Size = New Size(468, 170)
         'LinkLabel9
         Me.LinkLabel9.AutoSize = True
         Me.LinkLabel9.Location = New Point(420, 196)
@@ -1236,7 +1236,7 @@ Partial Class frmSalesInvoiceEntry
         Me.AutoScaleMode = AutoScaleMode.None
         Me.AutoScroll = True
         Me.ClientSize = New Size(1340, 860)
-        Me.Controls.Add(Me.lstproduct)
+        Me.Controls.Add(Me.lstpatient)
         Me.Controls.Add(Me.lstdoctor)
         Me.Controls.Add(Me.lstagent)
         Me.Controls.Add(Me.GroupBox2)

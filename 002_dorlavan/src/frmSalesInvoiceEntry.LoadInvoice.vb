@@ -61,7 +61,7 @@ Partial Public Class frmSalesInvoiceEntry
             Else
                 Panel2.Enabled = False
             End If
-            lstproduct.Visible = False
+            lstpatient.Visible = False
             lstdoctor.Visible = False
             lstagent.Visible = False
             ' Clearing both grids first keeps repeated loads from duplicating lines. Setting
@@ -153,7 +153,7 @@ Partial Public Class frmSalesInvoiceEntry
             txtagent.Text = dt.Rows(0)("agname").ToString
             txtupdatedon.Text = dt.Rows(0)("updatedate").ToString
             chktotaldiscount.Checked = True
-            lstproduct.Visible = False
+            lstpatient.Visible = False
             lstdoctor.Visible = False
             lstagent.Visible = False
             ' As in PP_Filldetails, this raises dgv_RowsRemoved and zeroes the subtotal until it
@@ -289,22 +289,22 @@ Partial Public Class frmSalesInvoiceEntry
 
     Private Sub txtproduct_Enter(sender As Object, e As EventArgs) Handles txtproduct.Enter
         GroupBox2.Visible = True
-        PP_FillStudentName_Search()
+        PP_FillTestName_Search()
     End Sub
     ''' <summary>
     ''' Lists the first 20 rows of tbltestheader with no ordering and no filter on the typed text.
-    ''' The results always appear in lststudent.
+    ''' The results always appear in lsttest.
     ''' </summary>
-    Private Sub PP_FillStudentName_Search()
-        lststudent.Visible = True
-        lststudent.Items.Clear()
+    Private Sub PP_FillTestName_Search()
+        lsttest.Visible = True
+        lsttest.Items.Clear()
         Dim dt As New DataTable
         Dim strSQL As String
         ' hsn is selected but never shown in the list.
         strSQL = "select testid,productname,price,hsn from tbltestheader limit 20"
         dt = GlobalValues.GetDataTable(strSQL, dt)
         If dt.Rows.Count > 0 Then
-            With lststudent
+            With lsttest
                 For count As Integer = 0 To dt.Rows.Count - 1
                     ' The test id becomes the item text (image index 0), and the name and price
                     ' follow as upper-cased subitems.
@@ -317,9 +317,9 @@ Partial Public Class frmSalesInvoiceEntry
     End Sub
     Private Sub txtproduct_KeyDown(sender As Object, e As KeyEventArgs) Handles txtproduct.KeyDown
         ' Down arrow moves into the list only when it has items, and selects the first entry.
-        If e.KeyCode = Keys.Down And lststudent.Items.Count > 0 Then
-            lststudent.Focus()
-            lststudent.Items(0).Selected = True
+        If e.KeyCode = Keys.Down And lsttest.Items.Count > 0 Then
+            lsttest.Focus()
+            lsttest.Items(0).Selected = True
         End If
         If e.KeyCode = Keys.Enter Then
             Dim dt As New DataTable

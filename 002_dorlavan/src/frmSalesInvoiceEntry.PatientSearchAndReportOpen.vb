@@ -6,7 +6,7 @@ Partial Public Class frmSalesInvoiceEntry
     Inherits System.Windows.Forms.Form
 
     Private Sub txtname_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtname.TextChanged
-        lstproduct.Items.Clear()
+        lstpatient.Items.Clear()
         Dim dth As New DataTable
         Dim sql As String
         Dim where As String
@@ -24,7 +24,7 @@ Partial Public Class frmSalesInvoiceEntry
             daH.Fill(dth)
 
             If dth.Rows.Count > 0 Then
-                With lstproduct
+                With lstpatient
                     For i As Integer = 0 To dth.Rows.Count - 1
                         ' Item text is the client id, and the subitems are 1 name, 2 age, 3 sex, 4
                         ' mobile. The Enter and double-click handlers read these indexes, so keep
@@ -36,11 +36,11 @@ Partial Public Class frmSalesInvoiceEntry
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile").ToString))
                     Next
                 End With
-                lstproduct.Visible = True
+                lstpatient.Visible = True
             Else
                 ' No match is taken as a new patient, so the fields tied to a stored client are
                 ' cleared and made editable.
-                lstproduct.Visible = False
+                lstpatient.Visible = False
                 txtclientid.Clear()
                 txtupid.Clear()
                 txtmobile.ReadOnly = False
@@ -55,7 +55,7 @@ Partial Public Class frmSalesInvoiceEntry
             daH.SelectCommand = New SQLiteCommand(sql, con)
             daH.Fill(dth)
             If dth.Rows.Count > 0 Then
-                With lstproduct
+                With lstpatient
                     For i As Integer = 0 To dth.Rows.Count - 1
                         .Items.Add(dth.Rows(i).Item("clientid"), 0)
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("clientname").ToString))
@@ -64,9 +64,9 @@ Partial Public Class frmSalesInvoiceEntry
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dth.Rows(i).Item("mobile").ToString))
                     Next
                 End With
-                lstproduct.Visible = True
+                lstpatient.Visible = True
             Else
-                lstproduct.Visible = False
+                lstpatient.Visible = False
                 txtclientid.Clear()
                 txtupid.Clear()
                 txtmobile.ReadOnly = False
@@ -78,10 +78,10 @@ Partial Public Class frmSalesInvoiceEntry
 
     End Sub
 
-    Private Sub lstproduct_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstproduct.KeyDown
+    Private Sub lstpatient_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstpatient.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If lstproduct.SelectedItems.Count <> 0 Then
-                With lstproduct.SelectedItems(0)
+            If lstpatient.SelectedItems.Count <> 0 Then
+                With lstpatient.SelectedItems(0)
                     Me.txtclientid.Text = .Text
                     Me.txtname.Text = .SubItems(1).Text
                     Me.txtmobile.Text = .SubItems(4).Text
@@ -90,26 +90,26 @@ Partial Public Class frmSalesInvoiceEntry
                 End With
                 ' Hide the list only after the fields are filled, because setting txtclientid
                 ' reloads txtname, which reruns the search and shows the list again.
-                lstproduct.Visible = False
+                lstpatient.Visible = False
             End If
         End If
     End Sub
 
-    Private Sub lstproduct_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstproduct.MouseDoubleClick
-        If lstproduct.SelectedItems.Count <> 0 Then
-            With lstproduct.SelectedItems(0)
+    Private Sub lstpatient_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstpatient.MouseDoubleClick
+        If lstpatient.SelectedItems.Count <> 0 Then
+            With lstpatient.SelectedItems(0)
                 Me.txtclientid.Text = .Text
                 Me.txtname.Text = .SubItems(1).Text
                 Me.txtmobile.Text = .SubItems(4).Text
                 Me.cmbsex.Text = .SubItems(3).Text
                 Me.txtage.Text = .SubItems(2).Text
             End With
-            lstproduct.Visible = False
+            lstpatient.Visible = False
         End If
     End Sub
 
-    Private Sub lstproduct_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstproduct.Leave
-        lstproduct.Visible = False
+    Private Sub lstpatient_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstpatient.Leave
+        lstpatient.Visible = False
     End Sub
 
     Private Sub txtclientid_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtclientid.TextChanged

@@ -388,7 +388,7 @@ Partial Public Class frmSalesInvoiceEntry
 
     End Sub
 
-    Private Sub lstproduct_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstproduct.SelectedIndexChanged
+    Private Sub lstpatient_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstpatient.SelectedIndexChanged
 
     End Sub
 

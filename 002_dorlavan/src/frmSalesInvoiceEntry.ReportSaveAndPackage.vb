@@ -452,14 +452,14 @@ Partial Public Class frmSalesInvoiceEntry
 
     Private Sub txtproduct_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtproduct.Leave
         'Check if child control has focus; if so, do nothing
-        If lststudent.Focused Then Exit Sub
+        If lsttest.Focused Then Exit Sub
 
         'If focus was lost to something other than the child control
         'do your thing here.
         GroupBox2.Visible = False
     End Sub
 
-    Private Sub lststudent_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lststudent.Leave
+    Private Sub lsttest_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lsttest.Leave
         GroupBox2.Visible = False
     End Sub
 End Class

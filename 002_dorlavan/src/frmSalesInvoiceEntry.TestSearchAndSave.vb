@@ -5,7 +5,7 @@ Partial Public Class frmSalesInvoiceEntry
 
     Private Sub txtproduct_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtproduct.TextChanged
 
-        lststudent.Items.Clear()
+        lsttest.Items.Clear()
         Dim dt As New DataTable
         Dim filter As String
         ' With Option Compare Text, "--select--" in any case counts as the placeholder. The check
@@ -22,7 +22,7 @@ Partial Public Class frmSalesInvoiceEntry
             daH.Fill(dt)
             If dt.Rows.Count > 0 Then
                 For i = 0 To dt.Rows.Count - 1
-                    With lststudent
+                    With lsttest
                         .Items.Add(dt.Rows(i)("testid"), 0)
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt.Rows(i)("productname")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt.Rows(i)("price")))
@@ -39,7 +39,7 @@ Partial Public Class frmSalesInvoiceEntry
             If dt.Rows.Count > 0 Then
 
                 For i = 0 To dt.Rows.Count - 1
-                    With lststudent
+                    With lsttest
                         .Items.Add(dt.Rows(i)("testid"), 0)
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt.Rows(i)("productname")))
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt.Rows(i)("price")))
@@ -51,13 +51,13 @@ Partial Public Class frmSalesInvoiceEntry
         End If
 
     End Sub
-    Private Sub lststudent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lststudent.KeyDown
-        If e.KeyCode = Keys.Enter AndAlso lststudent.SelectedItems.Count <> 0 Then
+    Private Sub lsttest_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lsttest.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso lsttest.SelectedItems.Count <> 0 Then
 
-            txtproductid.Text = lststudent.SelectedItems(0).SubItems(0).Text
-            ' Setting txtproduct fires txtproduct_TextChanged, which refills lststudent with
+            txtproductid.Text = lsttest.SelectedItems(0).SubItems(0).Text
+            ' Setting txtproduct fires txtproduct_TextChanged, which refills lsttest with
             ' matches for the chosen name.
-            txtproduct.Text = lststudent.FocusedItem.SubItems(1).Text
+            txtproduct.Text = lsttest.FocusedItem.SubItems(1).Text
             GroupBox2.Visible = False
 
             ' txtproductid is set first so its TextChanged handler has already loaded type, unit
@@ -65,14 +65,14 @@ Partial Public Class frmSalesInvoiceEntry
             btnadd_Click(sender, e)
         End If
     End Sub
-    Private Sub lststudent_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lststudent.MouseClick
-        txtproductid.Text = lststudent.SelectedItems(0).SubItems(0).Text
-        txtproduct.Text = lststudent.FocusedItem.SubItems(1).Text
+    Private Sub lsttest_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lsttest.MouseClick
+        txtproductid.Text = lsttest.SelectedItems(0).SubItems(0).Text
+        txtproduct.Text = lsttest.FocusedItem.SubItems(1).Text
         GroupBox2.Visible = False
         btnadd_Click(sender, e)
 
     End Sub
-    Private Sub lststudent_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lststudent.MouseDoubleClick
+    Private Sub lsttest_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lsttest.MouseDoubleClick
 
     End Sub
     Private Sub txtdesc_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdesc.Enter
@@ -285,11 +285,11 @@ Partial Public Class frmSalesInvoiceEntry
 
     End Function
     Private Sub txtname_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtname.KeyDown
-        ' Down moves into lstproduct and selects its first item, but only when the list has items.
+        ' Down moves into lstpatient and selects its first item, but only when the list has items.
         ' Otherwise the key is left alone.
-        If e.KeyCode = Keys.Down And lstproduct.Items.Count > 0 Then
-            lstproduct.Focus()
-            lstproduct.Items(0).Selected = True
+        If e.KeyCode = Keys.Down And lstpatient.Items.Count > 0 Then
+            lstpatient.Focus()
+            lstpatient.Items(0).Selected = True
         ElseIf e.KeyCode = Keys.Enter Then
             ' Enter moves straight on to the father field.
             txtfather.Focus()

@@ -87,7 +87,7 @@ Partial Public Class frmSalesInvoiceEntry
     Friend WithEvents txtclientid As System.Windows.Forms.TextBox
     Friend WithEvents txtid As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents lststudent As System.Windows.Forms.ListView
+    Friend WithEvents lsttest As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
@@ -99,7 +99,7 @@ Partial Public Class frmSalesInvoiceEntry
     ''' </summary>
     Friend WithEvents txtupdatedon As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnnew As System.Windows.Forms.Button
-    Friend WithEvents lstproduct As System.Windows.Forms.ListView
+    Friend WithEvents lstpatient As System.Windows.Forms.ListView
     Friend WithEvents id As System.Windows.Forms.ColumnHeader
     Friend WithEvents Name1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Mobile As System.Windows.Forms.ColumnHeader

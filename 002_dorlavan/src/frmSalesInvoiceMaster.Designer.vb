@@ -29,7 +29,7 @@ Partial Class frmSalesInvoiceMaster
         Me.lstdoctor = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
-        Me.lstproduct = New System.Windows.Forms.ListView()
+        Me.lstpatient = New System.Windows.Forms.ListView()
         Me.id = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Name1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.age = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -81,7 +81,7 @@ Partial Class frmSalesInvoiceMaster
         Me.Panel1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Controls.Add(Me.lstdoctor)
-        Me.Panel1.Controls.Add(Me.lstproduct)
+        Me.Panel1.Controls.Add(Me.lstpatient)
         Me.Panel1.Controls.Add(Me.txtname)
         Me.Panel1.Controls.Add(Me.Panel2)
         Me.Panel1.Controls.Add(Me.Button1)
@@ -118,21 +118,21 @@ Partial Class frmSalesInvoiceMaster
         Me.ColumnHeader2.Text = "Doctor Name"
         Me.ColumnHeader2.Width = 323
         '
-        'lstproduct
+        'lstpatient
         '
-        Me.lstproduct.BackColor = System.Drawing.SystemColors.InactiveCaption
-        Me.lstproduct.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.id, Me.Name1, Me.age, Me.sex, Me.Mobile, Me.lastrpt, Me.UHID})
-        Me.lstproduct.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lstproduct.FullRowSelect = True
-        Me.lstproduct.GridLines = True
-        Me.lstproduct.HideSelection = False
-        Me.lstproduct.Location = New System.Drawing.Point(733, 63)
-        Me.lstproduct.Name = "lstproduct"
-        Me.lstproduct.Size = New System.Drawing.Size(458, 232)
-        Me.lstproduct.TabIndex = 485
-        Me.lstproduct.UseCompatibleStateImageBehavior = False
-        Me.lstproduct.View = System.Windows.Forms.View.Details
-        Me.lstproduct.Visible = False
+        Me.lstpatient.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me.lstpatient.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.id, Me.Name1, Me.age, Me.sex, Me.Mobile, Me.lastrpt, Me.UHID})
+        Me.lstpatient.Font = New System.Drawing.Font("Calibri", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstpatient.FullRowSelect = True
+        Me.lstpatient.GridLines = True
+        Me.lstpatient.HideSelection = False
+        Me.lstpatient.Location = New System.Drawing.Point(733, 63)
+        Me.lstpatient.Name = "lstpatient"
+        Me.lstpatient.Size = New System.Drawing.Size(458, 232)
+        Me.lstpatient.TabIndex = 485
+        Me.lstpatient.UseCompatibleStateImageBehavior = False
+        Me.lstpatient.View = System.Windows.Forms.View.Details
+        Me.lstpatient.Visible = False
         '
         'id
         '
@@ -627,7 +627,7 @@ Partial Class frmSalesInvoiceMaster
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents dtp1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnSearch As System.Windows.Forms.Button
-    Friend WithEvents lstproduct As System.Windows.Forms.ListView
+    Friend WithEvents lstpatient As System.Windows.Forms.ListView
     Friend WithEvents id As System.Windows.Forms.ColumnHeader
     Friend WithEvents Name1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents age As System.Windows.Forms.ColumnHeader

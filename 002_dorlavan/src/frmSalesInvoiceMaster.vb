@@ -414,7 +414,7 @@ Public Class frmSalesInvoiceMaster
     Private Sub txtname_TextChanged(sender As Object, e As EventArgs) Handles txtname.TextChanged
         Dim strcheck1 As String
 
-        lstproduct.Items.Clear()
+        lstpatient.Items.Clear()
         Dim dt1 As New DataTable
         Dim sql1 As String
 
@@ -434,12 +434,12 @@ Public Class frmSalesInvoiceMaster
 
             If dt1.Rows.Count > 0 Then
 
-                With lstproduct
+                With lstpatient
                     For i As Integer = 0 To dt1.Rows.Count - 1
 
 
                         ' The item text is clientid, shown in a zero-width column, and selection
-                        ' copies it into txtclientid. The subitem order must follow the lstproduct
+                        ' copies it into txtclientid. The subitem order must follow the lstpatient
                         ' headers.
                         .Items.Add(dt1.Rows(i).Item("clientid"), 0)
                         .Items(.Items.Count - 1).SubItems.Add(UCase(dt1.Rows(i).Item("clientname")))
@@ -451,9 +451,9 @@ Public Class frmSalesInvoiceMaster
                     Next
                 End With
 
-                lstproduct.Visible = True
+                lstpatient.Visible = True
             Else
-                lstproduct.Visible = False
+                lstpatient.Visible = False
                 ' Clearing the id stops a patient filter from using a client that no longer
                 ' matches the typed text.
                 txtclientid.Clear()
@@ -469,7 +469,7 @@ Public Class frmSalesInvoiceMaster
 
             If dt1.Rows.Count > 0 Then
 
-                With lstproduct
+                With lstpatient
                     For i As Integer = 0 To dt1.Rows.Count - 1
 
 
@@ -483,9 +483,9 @@ Public Class frmSalesInvoiceMaster
                     Next
                 End With
 
-                lstproduct.Visible = True
+                lstpatient.Visible = True
             Else
-                lstproduct.Visible = False
+                lstpatient.Visible = False
                 txtclientid.Clear()
 
             End If
@@ -493,10 +493,10 @@ Public Class frmSalesInvoiceMaster
     End Sub
 
 
-    Private Sub lstproduct_KeyDown(sender As Object, e As KeyEventArgs) Handles lstproduct.KeyDown
+    Private Sub lstpatient_KeyDown(sender As Object, e As KeyEventArgs) Handles lstpatient.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If lstproduct.SelectedItems.Count <> 0 Then
-                With lstproduct.SelectedItems(0)
+            If lstpatient.SelectedItems.Count <> 0 Then
+                With lstpatient.SelectedItems(0)
                     ' The id is set before the name because setting txtname.Text runs
                     ' txtname_TextChanged again.
                     txtclientid.Text = .Text
@@ -505,20 +505,20 @@ Public Class frmSalesInvoiceMaster
                 End With
                 ' This must come after the text assignment, because the new search it triggers
                 ' makes the list visible again.
-                lstproduct.Visible = False
+                lstpatient.Visible = False
             End If
         End If
     End Sub
 
 
-    Private Sub lstproduct_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstproduct.MouseDoubleClick
-        If lstproduct.SelectedItems.Count <> 0 Then
-            With lstproduct.SelectedItems(0)
+    Private Sub lstpatient_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstpatient.MouseDoubleClick
+        If lstpatient.SelectedItems.Count <> 0 Then
+            With lstpatient.SelectedItems(0)
                 txtclientid.Text = .Text
                 txtname.Text = .SubItems.Item(1).Text
 
             End With
-            lstproduct.Visible = False
+            lstpatient.Visible = False
         End If
     End Sub
 
