@@ -60,9 +60,9 @@ Public Class ReportTests
             Assert.Equal({"2", "1"}, Listed(f))
             Assert.Equal({1, 2}, f.dgv1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Sno").Value))
             Assert.Equal({"450", "250", "200"}, {f.lbltotal.Text, f.lblpaid.Text, f.lblbal.Text})
-            f.cmbdoctor.Text = "sha"
+            f.txtdoctor.Text = "sha"
             f.lstdoctor.Items(0).Selected = True
-            Assert.Equal("SHAH", f.cmbdoctor.Text)
+            Assert.Equal("SHAH", f.txtdoctor.Text)
             f.CheckBox4.Checked = True
             f.btnSearch.PerformClick()
             Assert.Equal({"1"}, Listed(f))

@@ -24,7 +24,7 @@ Public Class autorefrange
     ''' Loads the parameters of test id into the combo (val1 shown, testcode as value) and their
     ''' saved ranges into the grid.
     ''' </summary>
-    Public Sub pp_1(ByVal id As String)
+    Public Sub PP_Filldetails(ByVal id As String)
         Dim dt As New DataTable
         Dim da As New SQLiteDataAdapter
 

@@ -411,11 +411,11 @@ Public Class frmProductEntry
         If e.ColumnIndex = 1 Then
             dgv.Rows.Remove(dgv.Rows(e.RowIndex))
         ElseIf e.ColumnIndex = 2 Then
-            pp_1(dgv.Rows(e.RowIndex).Cells(11).Value)
+            PP_Fill_Sugg(dgv.Rows(e.RowIndex).Cells(11).Value)
             cmbtcode.Text = dgv.Rows(e.RowIndex).Cells(11).Value
             GroupBox3.Visible = True
         ElseIf e.ColumnIndex = 0 Then
-            pp_2(dgv.Rows(e.RowIndex).Cells(11).Value)
+            PP_Fill_Rrange(dgv.Rows(e.RowIndex).Cells(11).Value)
             cmbtestcode.Text = dgv.Rows(e.RowIndex).Cells(11).Value
             GroupBox4.Visible = True
         End If
@@ -510,7 +510,7 @@ Public Class frmProductEntry
         End If
     End Sub
 
-    Public Sub ppt(ByVal id As String)
+    Public Sub PP_Fill_Testcodes(ByVal id As String)
         ' The id is quoted into the SQL with single quotes doubled, so an apostrophe stays inside
         ' the literal. The combo shows val1 and holds testcode as its value.
         GlobalValues.PP_FillCombo(cmbtcode, "SELECT testcode,val1 FROM tbltestdetails where hid='" & Replace(id, "'", "''") & "'", "val1", "testcode")
@@ -524,7 +524,7 @@ Public Class frmProductEntry
             MsgBox("Error")
             Exit Sub
         End If
-        ppt(txtid.Text)
+        PP_Fill_Testcodes(txtid.Text)
 
         GroupBox3.Visible = True
     End Sub
@@ -545,7 +545,7 @@ Public Class frmProductEntry
             Exit Sub
         End If
 
-        autorefrange.pp_1(txtid.Text)
+        autorefrange.PP_Filldetails(txtid.Text)
         autorefrange.Show()
     End Sub
 
@@ -569,7 +569,7 @@ Public Class frmProductEntry
         End If
     End Sub
 
-    Private Sub pp_1(ByVal id As String)
+    Private Sub PP_Fill_Sugg(ByVal id As String)
         Dim dt As New DataTable
         Dim da As New SQLiteDataAdapter
         dgv1.DataSource = Nothing
@@ -600,7 +600,7 @@ Public Class frmProductEntry
         End If
     End Sub
 
-    Private Sub pp_2(ByVal id As String)
+    Private Sub PP_Fill_Rrange(ByVal id As String)
         Dim dt As New DataTable
         Dim da As New SQLiteDataAdapter
         dgvrr.DataSource = Nothing
@@ -770,7 +770,7 @@ Public Class frmProductEntry
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' This reloads the grid from the database, dropping rows added but not yet saved.
-        pp_1(cmbtcode.SelectedValue.ToString())
+        PP_Fill_Sugg(cmbtcode.SelectedValue.ToString())
     End Sub
 
     Private Sub LinkLabel8_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel8.LinkClicked

@@ -47,7 +47,7 @@ Partial Public Class frmSalesInvoiceEntry
             txtdisper.Text = dis.ToString("n2")
             ' Runs while the total fields still hold the stored header values and before the grids
             ' are refilled.
-            cal_balance()
+            cal_gtotal()
             txtdocid.Text = dt.Rows(0)("docid").ToString
             txtdoctor.Text = dt.Rows(0)("docname").ToString
             txtagid.Text = dt.Rows(0)("agid").ToString
@@ -125,7 +125,7 @@ Partial Public Class frmSalesInvoiceEntry
     End Sub
     ''' <summary>
     ''' Reloads only the billing fields and test lines. Invoice number, dates and patient details
-    ''' are left as they are. dgv4 is not refilled, and the discount percentage and cal_balance are
+    ''' are left as they are. dgv4 is not refilled, and the discount percentage and cal_gtotal are
     ''' not recomputed.
     ''' </summary>
     Public Sub PP_Filldetails_addtest(ByVal id As String)

@@ -315,7 +315,7 @@ Partial Public Class frmSalesInvoiceEntry
         ' Discount amount from percent: a subtotal of 1200 at 10 percent gives 120.
         discountamt = Val(txtsubtotal.Text) / 100 * Val(txtdisper.Text)
         txtdiscountamount.Text = discountamt
-        cal_balance()
+        cal_gtotal()
     End Sub
 
     Private Sub txtdiscountamount_Leave(sender As Object, e As EventArgs) Handles txtdiscountamount.Leave
@@ -324,10 +324,10 @@ Partial Public Class frmSalesInvoiceEntry
         ' division give Infinity or NaN instead of raising an error.
         percent = Val(txtdiscountamount.Text) * 100 / Val(txtsubtotal.Text)
         txtdisper.Text = percent.ToString("n2")
-        cal_balance()
+        cal_gtotal()
     End Sub
 
-    Private Sub cal_balance()
+    Private Sub cal_gtotal()
         ' The grand total subtracts only the discount; paid receipts are not taken off here.
         txtgtotal.Text = Val(txtsubtotal.Text) - Val(txtdiscountamount.Text)
     End Sub

@@ -354,7 +354,7 @@ Partial Public Class frmSalesInvoiceEntry
             Exit Sub
         End If
 
-        Dim test As Decimal
+        Dim subtotal As Decimal
         Dim str As String
         Dim status As Boolean = PP_Validation()
         If status = False Then
@@ -395,9 +395,9 @@ Partial Public Class frmSalesInvoiceEntry
         For Each row As DataGridViewRow In dgv.Rows
             ' Val yields 0 for empty or non-numeric prices, so such rows add nothing. The sum
             ' covers every grid row, including the package line just added.
-            test = Val(test) + Val(row.Cells("price").Value)
+            subtotal = Val(subtotal) + Val(row.Cells("price").Value)
         Next
-        txtsubtotal.Text = test
+        txtsubtotal.Text = subtotal
         PP_SaveHeader_And_Details()
 
 

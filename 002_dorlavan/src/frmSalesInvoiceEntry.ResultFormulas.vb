@@ -32,11 +32,11 @@ Partial Public Class frmSalesInvoiceEntry
             Dim UREA As Decimal
             Dim CREAT As Decimal
             Dim HBA1C As Decimal
-            Dim HB1 As Decimal
+            Dim hb1 As Decimal
             Dim BUN1 As Decimal
             Dim FT4 As Decimal
             Dim FT3 As Decimal
-            Dim TSH As Decimal
+            Dim ISI As Decimal
             Dim ESR1 As Decimal
             Dim ESR2 As Decimal
             Dim Totpro As Decimal
@@ -44,7 +44,7 @@ Partial Public Class frmSalesInvoiceEntry
             Dim Albut As Decimal
             Dim totbili As Decimal
             Dim lym As Decimal
-            Dim month As Decimal
+            Dim mono As Decimal
             Dim RBC As Decimal
             Dim HCT As Decimal
             Dim WBC1 As Decimal
@@ -70,8 +70,6 @@ Partial Public Class frmSalesInvoiceEntry
                             ' Option Compare Text makes these code matches case-insensitive, so
                             ' "HB" also matches.
                             If dr.Cells(9).Value = "hb" Then
-                                ' Visual Basic names are case-insensitive, so hb1 is the HB1
-                                ' declared above.
                                 hb1 = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "rbc" Then
                                 RBC = Convert.ToDouble(dr.Cells(4).Value)
@@ -84,7 +82,7 @@ Partial Public Class frmSalesInvoiceEntry
                             ElseIf dr.Cells(9).Value = "lymp" Then
                                 lym = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "mono" Then
-                                month = Convert.ToDouble(dr.Cells(4).Value)
+                                mono = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "baso" Then
                                 Basp = Convert.ToDouble(dr.Cells(4).Value)
                             End If
@@ -122,7 +120,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' pads the result to two digits. For example, neutro 60, lymp 30,
                                 ' mono 6 and baso 1 give 3, shown as "03". A sum above 100 gives a
                                 ' negative value such as "-05".
-                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + month + Basp), 1)
+                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + mono + Basp), 1)
                                 dr.Cells(4).Value = x.ToString("D2")
                             End If
 
@@ -136,14 +134,14 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((WBC1 * lym / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "absmono" Then
-                                dr.Cells(4).Value = Math.Round((WBC1 * month / 100) / 1000, 1)
+                                dr.Cells(4).Value = Math.Round((WBC1 * mono / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "abseosin" Then
                                 ' The eosinophil share is recomputed from the other four
                                 ' percentages rather than read from the eosino cell, so it is not
                                 ' rounded first. For example, WBC 8000 with a remainder of 3 gives
                                 ' 0.24, shown as 0.2.
-                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + month + Basp)) / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + mono + Basp)) / 100) / 1000), 1)
                             End If
                             If dr.Cells(9).Value = "absbaso" Then
                                 dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
@@ -170,7 +168,7 @@ Partial Public Class frmSalesInvoiceEntry
                             ElseIf dr.Cells(9).Value = "lymp" Then
                                 lym = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "mono" Then
-                                month = Convert.ToDouble(dr.Cells(4).Value)
+                                mono = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "baso" Then
                                 Basp = Convert.ToDouble(dr.Cells(4).Value)
                             End If
@@ -187,7 +185,7 @@ Partial Public Class frmSalesInvoiceEntry
                         cbformula.Visible = 1
                         Try
                             If dr.Cells(9).Value = "eosino" Then
-                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + month + Basp), 1)
+                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + mono + Basp), 1)
                                 dr.Cells(4).Value = x.ToString("D2")
                             End If
 
@@ -198,10 +196,10 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((WBC1 * lym / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "absmono" Then
-                                dr.Cells(4).Value = Math.Round((WBC1 * month / 100) / 1000, 1)
+                                dr.Cells(4).Value = Math.Round((WBC1 * mono / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "abseosin" Then
-                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + month + Basp)) / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + mono + Basp)) / 100) / 1000), 1)
                             End If
                             If dr.Cells(9).Value = "absbaso" Then
                                 dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
@@ -336,7 +334,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 FT3 = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "isi" Then
-                                TSH = Convert.ToDouble(dr.Cells(4).Value)
+                                ISI = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                         Catch ex As Exception
 
@@ -365,7 +363,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' the isi value. For example, sv 13.2, nv 12.0 and isi 1.0 give
                                 ' 1.10. A zero nv throws in the Decimal division first, so the
                                 ' cell keeps its old value.
-                                dr.Cells(4).Value = Math.Round(((FT4 / FT3) ^ TSH), 2)
+                                dr.Cells(4).Value = Math.Round(((FT4 / FT3) ^ ISI), 2)
                             End If
                         Catch ex As Exception
 

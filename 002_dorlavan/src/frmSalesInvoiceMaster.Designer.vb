@@ -40,7 +40,7 @@ Partial Class frmSalesInvoiceMaster
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.txtdocid = New System.Windows.Forms.TextBox()
-        Me.cmbdoctor = New System.Windows.Forms.TextBox()
+        Me.txtdoctor = New System.Windows.Forms.TextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
         Me.Button3 = New System.Windows.Forms.Button()
@@ -183,7 +183,7 @@ Partial Class frmSalesInvoiceMaster
         '
         Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Panel2.Controls.Add(Me.txtdocid)
-        Me.Panel2.Controls.Add(Me.cmbdoctor)
+        Me.Panel2.Controls.Add(Me.txtdoctor)
         Me.Panel2.Controls.Add(Me.CheckBox1)
         Me.Panel2.Controls.Add(Me.CheckBox4)
         Me.Panel2.Controls.Add(Me.Button3)
@@ -214,15 +214,15 @@ Partial Class frmSalesInvoiceMaster
         Me.txtdocid.Size = New System.Drawing.Size(56, 16)
         Me.txtdocid.TabIndex = 487
         '
-        'cmbdoctor
+        'txtdoctor
         '
-        Me.cmbdoctor.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.cmbdoctor.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmbdoctor.Location = New System.Drawing.Point(388, 31)
-        Me.cmbdoctor.MaxLength = 50
-        Me.cmbdoctor.Name = "cmbdoctor"
-        Me.cmbdoctor.Size = New System.Drawing.Size(238, 26)
-        Me.cmbdoctor.TabIndex = 486
+        Me.txtdoctor.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtdoctor.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtdoctor.Location = New System.Drawing.Point(388, 31)
+        Me.txtdoctor.MaxLength = 50
+        Me.txtdoctor.Name = "txtdoctor"
+        Me.txtdoctor.Size = New System.Drawing.Size(238, 26)
+        Me.txtdoctor.TabIndex = 486
         '
         'CheckBox1
         '
@@ -646,7 +646,7 @@ Partial Class frmSalesInvoiceMaster
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents txtdocid As System.Windows.Forms.TextBox
-    Friend WithEvents cmbdoctor As System.Windows.Forms.TextBox
+    Friend WithEvents txtdoctor As System.Windows.Forms.TextBox
     Friend WithEvents edit As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents Delete As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents Sno As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -104,7 +104,7 @@ Public Class frmSalesInvoiceMaster
     End Sub
     Private Sub dgv1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv1.CellClick
 
-        Dim sql As String
+        Dim reply As String
 
         ' A negative row index is a header click, which has no invoice id.
         If e.RowIndex < 0 Then
@@ -120,8 +120,8 @@ Public Class frmSalesInvoiceMaster
             ' Cells(3) is the hidden b.id column.
             frmSalesInvoiceEntry.PP_Filldetails(dgv1.Rows(e.RowIndex).Cells(3).Value)
         ElseIf e.ColumnIndex = 1 Then
-            sql = MsgBox("Do You Want To Delete Data Permanently ?", MsgBoxStyle.YesNo)
-            If sql = vbYes Then
+            reply = MsgBox("Do You Want To Delete Data Permanently ?", MsgBoxStyle.YesNo)
+            If reply = vbYes Then
                 PP_Delete(dgv1.Rows(e.RowIndex).Cells(3).Value)
             End If
         End If
@@ -545,7 +545,7 @@ Public Class frmSalesInvoiceMaster
     ''' <summary>
     ''' Shares daH with the patient lookup and replaces its SelectCommand on every keystroke.
     ''' </summary>
-    Private Sub cmbdoctor_TextChanged(sender As Object, e As EventArgs) Handles cmbdoctor.TextChanged
+    Private Sub txtdoctor_TextChanged(sender As Object, e As EventArgs) Handles txtdoctor.TextChanged
         Dim strcheck1 As String
 
         lstdoctor.Items.Clear()
@@ -554,13 +554,13 @@ Public Class frmSalesInvoiceMaster
 
 
 
-        If cmbdoctor.Text <> "" And cmbdoctor.Text <> "--Select--" Then
+        If txtdoctor.Text <> "" And txtdoctor.Text <> "--Select--" Then
 
             strcheck1 = "where docname LIKE @search"
 
             sql1 = "select [docid],[docname] from tbldoctor  " & strcheck1 & "  order by docname limit 20"
             daH.SelectCommand = New SQLiteCommand(sql1, con)
-            daH.SelectCommand.Parameters.AddWithValue("@search", "%" & cmbdoctor.Text.Trim & "%")
+            daH.SelectCommand.Parameters.AddWithValue("@search", "%" & txtdoctor.Text.Trim & "%")
             daH.Fill(dt1)
 
             If dt1.Rows.Count > 0 Then
@@ -615,10 +615,10 @@ Public Class frmSalesInvoiceMaster
         If lstdoctor.SelectedItems.Count <> 0 Then
             With lstdoctor.SelectedItems(0)
                 txtdocid.Text = .Text
-                ' This assignment runs cmbdoctor_TextChanged, which clears and refills lstdoctor.
+                ' This assignment runs txtdoctor_TextChanged, which clears and refills lstdoctor.
                 ' Its search finds the chosen doctor again, so txtdocid is kept. The list is
                 ' hidden afterwards for the same reason as in the patient lookup.
-                cmbdoctor.Text = .SubItems.Item(1).Text
+                txtdoctor.Text = .SubItems.Item(1).Text
 
             End With
             lstdoctor.Visible = False
