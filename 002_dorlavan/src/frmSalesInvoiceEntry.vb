@@ -9,10 +9,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class frmSalesInvoiceEntry
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' InitializeComponent builds every control declared below. Any constructor code that touches a
-    ''' control must come after this call, or it will find the field still Nothing.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
         ' Given before its window is made: under Mono a window moved under the MDI client afterwards
@@ -23,12 +19,7 @@ Partial Public Class frmSalesInvoiceEntry
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Finally makes the base Dispose run even if disposing the component container throws,
-        ' so the form's window handle is always released.
         Try
-            ' disposing is False only when this is called from a finalizer. Other managed objects
-            ' must not be touched then. components stays Nothing unless the designer placed a
-            ' component that needs the container.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -40,11 +31,6 @@ Partial Public Class frmSalesInvoiceEntry
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' All controls are declared Friend WithEvents so that Handles clauses in the other part of
-    ''' this partial class can attach to them. Assigning a new object to one of these fields moves
-    ''' those handlers to the new object.
-    ''' </summary>
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents btnsave As System.Windows.Forms.Button
@@ -77,10 +63,6 @@ Partial Public Class frmSalesInvoiceEntry
     Friend WithEvents txtdesc As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
-    ''' <summary>
-    ''' Although named with a txt prefix, this and txtddate are DateTimePicker controls. Read their
-    ''' Value, not a parsed Text.
-    ''' </summary>
     Friend WithEvents txtdate As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtddate As System.Windows.Forms.DateTimePicker
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -94,9 +76,6 @@ Partial Public Class frmSalesInvoiceEntry
     Friend WithEvents txtdue As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' This is also a DateTimePicker, like txtreportingdate and txttdate further down.
-    ''' </summary>
     Friend WithEvents txtupdatedon As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnnew As System.Windows.Forms.Button
     Friend WithEvents lstpatient As System.Windows.Forms.ListView
@@ -110,23 +89,11 @@ Partial Public Class frmSalesInvoiceEntry
     Friend WithEvents unit1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents btnreprint As System.Windows.Forms.Button
     Friend WithEvents LinkLabel13 As System.Windows.Forms.LinkLabel
-    ''' <summary>
-    ''' This is a RichTextBox. Its Text holds plain text, and any formatting is kept only in its Rtf
-    ''' property.
-    ''' </summary>
     Friend WithEvents txtcomment As System.Windows.Forms.RichTextBox
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
-    ''' <summary>
-    ''' This is a check box column, so its cell Value is Boolean or Nothing for a row that has never
-    ''' been checked.
-    ''' </summary>
     Friend WithEvents Bold As System.Windows.Forms.DataGridViewCheckBoxColumn
-    ''' <summary>
-    ''' Detete is the name the designer uses for this button column. Code that refers to the column
-    ''' must use that exact name.
-    ''' </summary>
     Friend WithEvents Detete As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents val1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents val2 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -138,11 +105,6 @@ Partial Public Class frmSalesInvoiceEntry
     Friend WithEvents testcode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents method As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    ''' <summary>
-    ''' Both adapters are form-level fields, so every method in this form that uses them shares the
-    ''' same instance. VB runs field initializers before the constructor body, so both adapters
-    ''' already exist when InitializeComponent runs.
-    ''' </summary>
     Dim daH As New SQLiteDataAdapter
     Dim da As New SQLiteDataAdapter
 
