@@ -47,11 +47,9 @@ Module GlobalValues
     Public Sub PP_Create_Connection()
         Try
             ''If Database value is blank set to default
-            Dim dbcon As String
             Dim servr As String
             If My.Settings.server = "" Then servr = appPath & "\labdb.db" Else servr = My.Settings.server
-            dbcon = "Data Source=" & servr & ";Version=3;"
-            con.ConnectionString = dbcon
+            con.ConnectionString = "Data Source=" & servr & ";Version=3;"
             con.Open()
 
         Catch ex As SQLiteException
@@ -179,19 +177,16 @@ Module GlobalValues
     '''    String Value Of Required Value
 
     Public Function GF_Get_Value_One(ByVal sTable As String, ByVal SearchInField As String, ByVal SearchValue As String, ByVal GetField As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
 
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
-        Dim strmplr As String
         GF_Get_Value_One = ""
         sq.SelectCommand = New SQLiteCommand("Select " & GetField & " from " + sTable + " where " & SearchInField & "=@val", con)
         sq.SelectCommand.Parameters.AddWithValue("@val", If(SearchValue, ""))
         sq.Fill(ds)
         If ds.Tables(0).Rows.Count > 0 Then
-            strmplr = ds.Tables(0).Rows(0)(GetField).ToString
-            GF_Get_Value_One = strmplr
+            GF_Get_Value_One = ds.Tables(0).Rows(0)(GetField).ToString
         End If
 
         Return GF_Get_Value_One
@@ -199,7 +194,6 @@ Module GlobalValues
 
     ''Next code number: max value of the field plus one
     Public Function PP_GetCode(ByVal Sfield As String, ByVal sTable As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
 
         Dim ds As New DataSet
@@ -215,50 +209,44 @@ Module GlobalValues
     End Function
 
     Public Function PP_Save(ByVal str As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim msg As String
         Dim sq As SQLiteDataAdapter
-        Dim ds As New DataSet
         sq = New SQLiteDataAdapter
         Try
             sq.InsertCommand = New SQLiteCommand(str, con)
             sq.InsertCommand.ExecuteNonQuery()
             msg = "Your Data Saved Successfully"
         Catch ex As Exception
-            msg = Err.Description.ToString
+            msg = Err.Description
             If InStr(ex.Message, "UNIQUE constraint failed") > 0 Then msg = "Sorry,Entered " + UniqueValue + " is always exist ! please change the value and try again.."
         End Try
         Return msg
     End Function
 
     Public Function PP_Update(ByVal str As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim msg As String
         Dim sq As SQLiteDataAdapter
-        Dim ds As New DataSet
         sq = New SQLiteDataAdapter
         Try
             sq.UpdateCommand = New SQLiteCommand(str, con)
             sq.UpdateCommand.ExecuteNonQuery()
             msg = "Your Data Saved Successfully"
         Catch ex As Exception
-            msg = ex.Message.ToString
+            msg = ex.Message
         End Try
         Return msg
     End Function
 
     Public Function PP_Delete(ByVal str As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim msg As String
         Dim sq As SQLiteDataAdapter
-        Dim ds As New DataSet
         sq = New SQLiteDataAdapter
         Try
             sq.DeleteCommand = New SQLiteCommand(str, con)
             sq.DeleteCommand.ExecuteNonQuery()
             msg = "Your Data Deleted Successfully"
         Catch ex As Exception
-            msg = ex.Message.ToString
+            msg = ex.Message
         End Try
         Return msg
     End Function
@@ -273,7 +261,6 @@ Module GlobalValues
     '    value: value field of combobox
 
     Public Sub PP_FillCombo(ByVal cmb As ComboBox, ByVal str As String, ByVal display As String, ByVal value As String)
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
@@ -558,8 +545,6 @@ Module GlobalValues
     Public Function GetDataTable(ByVal SqlSelectCommandText As String, ByRef dataTable As DataTable) As DataTable
         Try
 
-            Dim sqlSelectCommand As New SQLiteCommand(SqlSelectCommandText, con)
-            Dim sqlDataAdapter As New SQLiteDataAdapter(sqlSelectCommand)
             Dim sqlDataSet As New DataSet
             sqlDataSet = GetDataSet(SqlSelectCommandText)
             If sqlDataSet.Tables.Count > 0 Then
@@ -634,7 +619,6 @@ Module GlobalValues
     End Sub
 
     Public Function Get_Param(ByVal COUNTERCODE As String, ByVal doc As String, ByVal tran As SQLiteTransaction) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
@@ -670,12 +654,10 @@ Module GlobalValues
         Return Get_Param
     End Function
     Public Function Get_Param_Sales(ByVal COUNTERCODE As String, ByVal doc As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
         Dim pval As String
-        Dim ustr As String
         Get_Param_Sales = ""
         sq.SelectCommand = New SQLiteCommand("Select Nos from Paramtable where doc=@doc and countercode=@code ", con)
         sq.SelectCommand.Parameters.AddWithValue("@doc", If(doc, ""))
@@ -698,12 +680,10 @@ Module GlobalValues
         Return Get_Param_Sales
     End Function
     Public Function Get_Param_Sales(ByVal COUNTERCODE As String, ByVal doc As String, ByVal tran As SQLiteTransaction) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
         Dim pval As String
-        Dim ustr As String
         Get_Param_Sales = ""
         sq.SelectCommand = New SQLiteCommand("Select Nos from Paramtable where doc=@doc and countercode=@code ", con, tran)
         sq.SelectCommand.Parameters.AddWithValue("@doc", If(doc, ""))
@@ -727,9 +707,7 @@ Module GlobalValues
     End Function
     Public Sub Get_Param_Sales_Update(ByVal COUNTERCODE As String, ByVal doc As String, ByVal lastnos As String, ByVal tran As SQLiteTransaction)
 
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
-        Dim ds As New DataSet
         sq = New SQLiteDataAdapter
 
         Dim ustr As String
@@ -744,7 +722,6 @@ Module GlobalValues
 
     End Sub
     Public Function Get_Param(ByVal COUNTERCODE As String, ByVal doc As String) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
@@ -781,12 +758,9 @@ Module GlobalValues
         Return Get_Param
     End Function
     Public Function Get_lastParam(ByVal countercode As String, ByVal doc As String, ByVal tran As SQLiteTransaction) As String
-        Dim scmd As New SQLiteCommandBuilder
         Dim sq As SQLiteDataAdapter
         Dim ds As New DataSet
         sq = New SQLiteDataAdapter
-        Dim pval As String
-        Dim ustr As String
 
         sq.SelectCommand = New SQLiteCommand("Select Nos from Paramtable where doc=@doc and countercode=@code ", con, tran)
         sq.SelectCommand.Parameters.AddWithValue("@doc", If(doc, ""))

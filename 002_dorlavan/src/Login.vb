@@ -343,7 +343,6 @@ Public Class Login
             MsgBox("Already Running")
         Else
             Dim startInfo As New ProcessStartInfo
-            Dim P1 As New Process
             With startInfo
                 .UseShellExecute = True
                 .FileName = "utility.exe"
@@ -353,7 +352,7 @@ Public Class Login
                 .Verb = "runas"
             End With
             Try
-                P1 = Process.Start(startInfo)
+                Process.Start(startInfo)
             Catch ex As System.ComponentModel.Win32Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try

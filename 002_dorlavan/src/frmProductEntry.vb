@@ -428,12 +428,10 @@ Public Class frmProductEntry
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         With dgv
             Try
-                Dim RowCount As Integer
                 Dim SelectedRowIndex As Integer
                 Dim SelectedColumnIndex As Integer
                 Dim UpRow As DataGridViewRow
 
-                RowCount = .Rows.Count
                 SelectedRowIndex = .SelectedCells(0).OwningRow.Index
 
                 ' The first row cannot move up.
@@ -686,12 +684,12 @@ Public Class frmProductEntry
             Next
 
             tran.Commit()
-            MsgBox("Data Saved..," & New String(Err.Description.ToCharArray) & "", MsgBoxStyle.Information)
+            MsgBox("Data Saved..," & Err.Description & "", MsgBoxStyle.Information)
 
 
         Catch ex As Exception
             tran.Rollback()
-            MsgBox("Data Not Saved..," & New String(Err.Description.ToCharArray) & "", MsgBoxStyle.Critical)
+            MsgBox("Data Not Saved..," & Err.Description & "", MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -748,12 +746,12 @@ Public Class frmProductEntry
             Next
 
             tran.Commit()
-            MsgBox("Data Saved..," & New String(Err.Description.ToCharArray) & "", MsgBoxStyle.Information)
+            MsgBox("Data Saved..," & Err.Description & "", MsgBoxStyle.Information)
 
 
         Catch ex As Exception
             tran.Rollback()
-            MsgBox("Data Not Saved..," & New String(Err.Description.ToCharArray) & "", MsgBoxStyle.Critical)
+            MsgBox("Data Not Saved..," & Err.Description & "", MsgBoxStyle.Critical)
         End Try
 
     End Sub

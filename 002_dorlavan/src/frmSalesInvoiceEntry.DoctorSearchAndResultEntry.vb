@@ -254,7 +254,7 @@ Partial Public Class frmSalesInvoiceEntry
         txtcomment.Clear()
         txtproid.Clear()
         txtrepid.Clear()
-        cbnewpage.CheckState = False
+        cbnewpage.CheckState = CheckState.Unchecked
 
         dgv2.DataSource = Nothing
         dgv2.RowCount = 0
@@ -291,9 +291,8 @@ Partial Public Class frmSalesInvoiceEntry
         Else
             Dim p1 As String
             p1 = MsgBox("Do You Want To Print All Reports?", vbYesNo)
-            ' 6 is the Yes answer. Every row is ticked so that the print handler prints all
-            ' reports.
-            If p1 = 6 Then
+            ' Every row is ticked so that the print handler prints all reports.
+            If p1 = vbYes Then
                 For Each p As DataGridViewRow In dgv.Rows
                     p.Cells("slt").Value = True
                 Next

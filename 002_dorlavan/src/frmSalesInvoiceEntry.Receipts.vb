@@ -50,8 +50,8 @@ Partial Public Class frmSalesInvoiceEntry
     End Sub
 
     Private Sub lstagent_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles lstagent.KeyDown
-        ' Key code 13 is Enter, which picks the highlighted agent like a double click does.
-        If e.KeyCode = 13 Then
+        ' Enter picks the highlighted agent like a double click does.
+        If e.KeyCode = Keys.Enter Then
             ' The id is set before the name because assigning txtagent.Text re-runs the search,
             ' which clears txtagid only when nothing matches.
             txtagid.Text = lstagent.SelectedItems(0).SubItems(0).Text
@@ -176,7 +176,7 @@ Partial Public Class frmSalesInvoiceEntry
             daH.UpdateCommand.Parameters.AddWithValue("@paidamount", txtpaidamount_main.Text)
             daH.UpdateCommand.Parameters.AddWithValue("@id", txtid.Text)
             daH.UpdateCommand.ExecuteNonQuery()
-            MsgBox("Data Updated Successfully", 64 + 0)
+            MsgBox("Data Updated Successfully", MsgBoxStyle.Information)
             txttid.Clear()
             txttdate.Text = Date.Now
             txttamount.Clear()
@@ -253,8 +253,8 @@ Partial Public Class frmSalesInvoiceEntry
         ElseIf e.ColumnIndex = 1 Then
             If MDIParent1.Label4.Text.Contains("admin") Then
                 Dim a1 As String
-                ' Style 4 shows Yes and No buttons; only Yes deletes.
-                a1 = MsgBox("Do You Want To Delete Data Permanently ?", 4)
+                ' Only Yes deletes.
+                a1 = MsgBox("Do You Want To Delete Data Permanently ?", MsgBoxStyle.YesNo)
                 If a1 = vbYes Then
                     PP_Delete(dgvt.Rows(e.RowIndex).Cells(2).Value)
                 End If
@@ -311,10 +311,8 @@ Partial Public Class frmSalesInvoiceEntry
     End Sub
 
     Private Sub txtdisper_Leave(sender As Object, e As EventArgs) Handles txtdisper.Leave
-        Dim discountamt As Double
         ' Discount amount from percent: a subtotal of 1200 at 10 percent gives 120.
-        discountamt = Val(txtsubtotal.Text) / 100 * Val(txtdisper.Text)
-        txtdiscountamount.Text = discountamt
+        txtdiscountamount.Text = Val(txtsubtotal.Text) / 100 * Val(txtdisper.Text)
         cal_gtotal()
     End Sub
 

@@ -383,7 +383,7 @@ Partial Public Class frmSalesInvoiceEntry
                     .Rows(.Rows.Count - 1).Cells("price").Value = row("packrate")
                     .Rows(.Rows.Count - 1).Cells("reporting").Value = "Done"
                     ' packtest holds the package's comma-separated test ids.
-                    txtpackagetest.Text = CType(row("packtest"), String)
+                    txtpackagetest.Text = row("packtest")
                 End With
 
                 PP_DGVAutoResize_Global(dgv)
@@ -403,9 +403,6 @@ Partial Public Class frmSalesInvoiceEntry
 
         ' start saving in details
         Try
-            Dim ed As Date = Date.Now
-            Dim sd As String
-            sd = ed.Month.ToString() + "/" + ed.Day.ToString() + "/" + ed.Year.ToString ' get end date in syntax format
             ' For example, "3, 7,12" splits into three ids that bind as @testid0..@testid2 after
             ' trimming. An empty packtest gives one empty id that matches no test.
             Dim testIds As String() = txtpackagetest.Text.Split(","c)
