@@ -28,7 +28,7 @@ Partial Public Class frmSalesInvoiceEntry
         ' An empty grid skips all recalculation.
         If dgv2.RowCount <> 0 Then
             Dim dr As DataGridViewRow
-            Dim Basp As Decimal
+            Dim baso As Decimal
             Dim UREA As Decimal
             Dim CREAT As Decimal
             Dim HBA1C As Decimal
@@ -40,16 +40,16 @@ Partial Public Class frmSalesInvoiceEntry
             Dim ESR1 As Decimal
             Dim ESR2 As Decimal
             Dim Totpro As Decimal
-            Dim BILI1 As Decimal
-            Dim Albut As Decimal
+            Dim dirbili As Decimal
+            Dim albu As Decimal
             Dim totbili As Decimal
             Dim lym As Decimal
             Dim mono As Decimal
             Dim RBC As Decimal
             Dim HCT As Decimal
             Dim WBC1 As Decimal
-            Dim NEUTt As Decimal
-            Dim TotChortt As Decimal
+            Dim neutro As Decimal
+            Dim totcho As Decimal
             Dim LDL, HDL As Decimal
             Dim Trigly As Decimal
             Try
@@ -78,13 +78,13 @@ Partial Public Class frmSalesInvoiceEntry
                             ElseIf dr.Cells(9).Value = "wbc" Then
                                 WBC1 = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "neutro" Then
-                                NEUTt = Convert.ToDouble(dr.Cells(4).Value)
+                                neutro = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "lymp" Then
                                 lym = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "mono" Then
                                 mono = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "baso" Then
-                                Basp = Convert.ToDouble(dr.Cells(4).Value)
+                                baso = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                         Catch ex As Exception
 
@@ -120,7 +120,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' pads the result to two digits. For example, neutro 60, lymp 30,
                                 ' mono 6 and baso 1 give 3, shown as "03". A sum above 100 gives a
                                 ' negative value such as "-05".
-                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + mono + Basp), 1)
+                                Dim x As Integer = Math.Round(100 - (neutro + lym + mono + baso), 1)
                                 dr.Cells(4).Value = x.ToString("D2")
                             End If
 
@@ -128,7 +128,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "absneut" Then
                                 ' The percentage of WBC is divided by 1000. For example, WBC 8000
                                 ' with neutro 60 gives 4.8.
-                                dr.Cells(4).Value = Math.Round((WBC1 * NEUTt / 100) / 1000, 1)
+                                dr.Cells(4).Value = Math.Round((WBC1 * neutro / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "abslymp" Then
                                 dr.Cells(4).Value = Math.Round((WBC1 * lym / 100) / 1000, 1)
@@ -141,10 +141,10 @@ Partial Public Class frmSalesInvoiceEntry
                                 ' percentages rather than read from the eosino cell, so it is not
                                 ' rounded first. For example, WBC 8000 with a remainder of 3 gives
                                 ' 0.24, shown as 0.2.
-                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + mono + Basp)) / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (neutro + lym + mono + baso)) / 100) / 1000), 1)
                             End If
                             If dr.Cells(9).Value = "absbaso" Then
-                                dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * baso / 100) / 1000), 1)
                             End If
                         Catch ex As Exception
 
@@ -164,13 +164,13 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "wbc" Then
                                 WBC1 = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "neutro" Then
-                                NEUTt = Convert.ToDouble(dr.Cells(4).Value)
+                                neutro = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "lymp" Then
                                 lym = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "mono" Then
                                 mono = Convert.ToDouble(dr.Cells(4).Value)
                             ElseIf dr.Cells(9).Value = "baso" Then
-                                Basp = Convert.ToDouble(dr.Cells(4).Value)
+                                baso = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                         Catch ex As Exception
 
@@ -185,12 +185,12 @@ Partial Public Class frmSalesInvoiceEntry
                         cbformula.Visible = 1
                         Try
                             If dr.Cells(9).Value = "eosino" Then
-                                Dim x As Integer = Math.Round(100 - (NEUTt + lym + mono + Basp), 1)
+                                Dim x As Integer = Math.Round(100 - (neutro + lym + mono + baso), 1)
                                 dr.Cells(4).Value = x.ToString("D2")
                             End If
 
                             If dr.Cells(9).Value = "absneut" Then
-                                dr.Cells(4).Value = Math.Round((WBC1 * NEUTt / 100) / 1000, 1)
+                                dr.Cells(4).Value = Math.Round((WBC1 * neutro / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "abslymp" Then
                                 dr.Cells(4).Value = Math.Round((WBC1 * lym / 100) / 1000, 1)
@@ -199,10 +199,10 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((WBC1 * mono / 100) / 1000, 1)
                             End If
                             If dr.Cells(9).Value = "abseosin" Then
-                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (NEUTt + lym + mono + Basp)) / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * (100 - (neutro + lym + mono + baso)) / 100) / 1000), 1)
                             End If
                             If dr.Cells(9).Value = "absbaso" Then
-                                dr.Cells(4).Value = Math.Round(((WBC1 * Basp / 100) / 1000), 1)
+                                dr.Cells(4).Value = Math.Round(((WBC1 * baso / 100) / 1000), 1)
                             End If
                         Catch ex As Exception
 
@@ -221,7 +221,7 @@ Partial Public Class frmSalesInvoiceEntry
                         cbformula.Visible = 1
                         Try
                             If dr.Cells(9).Value = "totcho" Then
-                                TotChortt = Convert.ToDouble(dr.Cells(4).Value)
+                                totcho = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "trigly" Then
                                 Trigly = Convert.ToDouble(dr.Cells(4).Value)
@@ -232,7 +232,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "ldlcho" Then
                                 ' For example, total 200, HDL 50 and trigly 150 give 200 - (50 +
                                 ' 30) = 120.00.
-                                dr.Cells(4).Value = Math.Round((TotChortt - (HDL + Trigly / 5)), 2)
+                                dr.Cells(4).Value = Math.Round((totcho - (HDL + Trigly / 5)), 2)
                                 ' LDL is read back from the cell, so the ratios below use the
                                 ' value rounded to two places. The ldlhdlr and hdlldlr rows must
                                 ' lie below ldlcho to see it.
@@ -245,7 +245,7 @@ Partial Public Class frmSalesInvoiceEntry
                             If dr.Cells(9).Value = "chohdlr" Then
                                 ' HDL and LDL are Decimal, so a zero divisor raises
                                 ' DivideByZeroException and leaves the cell unchanged.
-                                dr.Cells(4).Value = Math.Round((TotChortt / HDL), 2)
+                                dr.Cells(4).Value = Math.Round((totcho / HDL), 2)
                             End If
                             If dr.Cells(9).Value = "ldlhdlr" Then
                                 dr.Cells(4).Value = Math.Round((LDL / HDL), 2)
@@ -254,7 +254,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 dr.Cells(4).Value = Math.Round((HDL / LDL), 2)
                             End If
                             If dr.Cells(9).Value = "nonhdl" Then
-                                dr.Cells(4).Value = Math.Round((TotChortt - HDL), 2)
+                                dr.Cells(4).Value = Math.Round((totcho - HDL), 2)
                             End If
                         Catch ex As Exception
 
@@ -383,13 +383,13 @@ Partial Public Class frmSalesInvoiceEntry
                                 totbili = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "dirbili" Then
-                                BILI1 = Convert.ToDouble(dr.Cells(4).Value)
+                                dirbili = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "totpro" Then
                                 Totpro = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "albu" Then
-                                Albut = Convert.ToDouble(dr.Cells(4).Value)
+                                albu = Convert.ToDouble(dr.Cells(4).Value)
                             End If
 
                         Catch ex As Exception
@@ -406,18 +406,18 @@ Partial Public Class frmSalesInvoiceEntry
                         Try
 
                             If dr.Cells(9).Value = "indbili" Then
-                                dr.Cells(4).Value = Math.Round((totbili - BILI1), 2)
+                                dr.Cells(4).Value = Math.Round((totbili - dirbili), 2)
                             End If
 
 
                             If dr.Cells(9).Value = "glub" Then
-                                dr.Cells(4).Value = Math.Round((Totpro - Albut), 2)
+                                dr.Cells(4).Value = Math.Round((Totpro - albu), 2)
                             End If
                             If dr.Cells(9).Value = "agratio" Then
                                 ' For example, albumin 4 and total protein 7 give 4 / 3 = 1.33.
                                 ' Equal values make the Decimal divisor zero, which throws and
                                 ' leaves the cell unchanged.
-                                dr.Cells(4).Value = Math.Round((Albut / (Totpro - Albut)), 2)
+                                dr.Cells(4).Value = Math.Round((albu / (Totpro - albu)), 2)
                             End If
                         Catch ex As Exception
 
@@ -440,7 +440,7 @@ Partial Public Class frmSalesInvoiceEntry
                                 Totpro = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "albu" Then
-                                Albut = Convert.ToDouble(dr.Cells(4).Value)
+                                albu = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                         Catch ex As Exception
 
@@ -454,7 +454,7 @@ Partial Public Class frmSalesInvoiceEntry
                         cbformula.Visible = 1
                         Try
                             If dr.Cells(9).Value = "glub" Then
-                                dr.Cells(4).Value = Math.Round((Totpro - Albut), 2)
+                                dr.Cells(4).Value = Math.Round((Totpro - albu), 2)
                             End If
                         Catch ex As Exception
 
@@ -477,11 +477,11 @@ Partial Public Class frmSalesInvoiceEntry
                                 totbili = Convert.ToDouble(dr.Cells(4).Value)
                             End If
                             If dr.Cells(9).Value = "dirbili" Then
-                                BILI1 = Convert.ToDouble(dr.Cells(4).Value)
+                                dirbili = Convert.ToDouble(dr.Cells(4).Value)
                             End If
 
                             If dr.Cells(9).Value = "indbili" Then
-                                dr.Cells(4).Value = Math.Round((totbili - BILI1), 2)
+                                dr.Cells(4).Value = Math.Round((totbili - dirbili), 2)
                             End If
                         Catch ex As Exception
 
